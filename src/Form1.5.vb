@@ -75,7 +75,7 @@ Partial Public Class Form1
     ''' Wraps a table name in MySQL backticks and doubles any backtick inside it, so the suffix from
     ''' server.Text stays part of one identifier. For example, a`b becomes `a``b`.
     ''' </summary>
-    Private Function tabla(ByVal nombre As String) As String
+    Private Function TablaNombre(ByVal nombre As String) As String
         Return "`" & nombre.Replace("`", "``") & "`"
     End Function
 
@@ -122,7 +122,7 @@ Partial Public Class Form1
         End Try
 
 
-        Query = "Truncate Table " & tabla("cumple_dias" & server.Text) & ";"
+        Query = "Truncate Table " & TablaNombre("cumple_dias" & server.Text) & ";"
         CMD = New MySqlCommand()
         CMD.CommandText = Query
         CMD.CommandType = CommandType.Text
@@ -162,7 +162,7 @@ Partial Public Class Form1
 
         Dim exc_commmand_5 As MySqlCommand = New MySqlCommand
         exc_commmand_5.Connection = dbcon4
-        exc_commmand_5.CommandText = "SELECT * FROM " & tabla("usuarios" & server.Text) & " where activo = '1';"
+        exc_commmand_5.CommandText = "SELECT * FROM " & TablaNombre("usuarios" & server.Text) & " where activo = '1';"
         exc_commmand_5.CommandType = CommandType.Text
         Dim exc_consult_5 As IDataReader = exc_commmand_5.ExecuteReader
 
@@ -241,7 +241,7 @@ Partial Public Class Form1
             DBCon.Open()
         End Try
         Try
-            xcad = "INSERT INTO " & "velnenix_SISFI_NET" & "." & tabla(altas) & "(Cod_cli,cliente,email,telefono,fecha_nacimiento,anos_cumple) values(@ncod,@nombre,@email,@telefono,@f_nacimiento,@anos)"
+            xcad = "INSERT INTO " & "velnenix_SISFI_NET" & "." & TablaNombre(altas) & "(Cod_cli,cliente,email,telefono,fecha_nacimiento,anos_cumple) values(@ncod,@nombre,@email,@telefono,@f_nacimiento,@anos)"
             CMD = New MySqlCommand()
             CMD.CommandText = xcad
             CMD.Parameters.AddWithValue("@ncod", ncod)
@@ -283,7 +283,7 @@ Partial Public Class Form1
 
         Try
             DBCMD.Connection = DBCon
-            DBCMD.CommandText = "SELECT * FROM " & tabla("cumple_dias" & server.Text) & ";"
+            DBCMD.CommandText = "SELECT * FROM " & TablaNombre("cumple_dias" & server.Text) & ";"
             DBCMD.CommandType = CommandType.Text
             DBCMD.Connection = DBCon
             DBDA = New MySqlDataAdapter(DBCMD)
@@ -322,7 +322,7 @@ Partial Public Class Form1
 
             DBCon.Open()
             CMD.Connection = DBCon
-            CMD.CommandText = "SELECT * FROM " & tabla("USUARIOS" & server.Text) & " where (NOMBRE like @que) or (APELLIDOS like @que) or (SOCIO like @que);"
+            CMD.CommandText = "SELECT * FROM " & TablaNombre("USUARIOS" & server.Text) & " where (NOMBRE like @que) or (APELLIDOS like @que) or (SOCIO like @que);"
             CMD.Parameters.AddWithValue("@que", que & "%")
             CMD.CommandType = CommandType.Text
             CMD.Connection = DBCon
@@ -364,7 +364,7 @@ Partial Public Class Form1
 
             CMD = New MySqlCommand()
             CMD.Connection = DBCon
-            CMD.CommandText = "SELECT * FROM " & tabla("EMPRESAS" & server.Text) & " WHERE ID= @id;"
+            CMD.CommandText = "SELECT * FROM " & TablaNombre("EMPRESAS" & server.Text) & " WHERE ID= @id;"
             CMD.Parameters.AddWithValue("@id", id_EMPRESA.Text)
 
             CMD.CommandType = CommandType.Text
@@ -399,7 +399,7 @@ Partial Public Class Form1
 
             CMD = New MySqlCommand()
             CMD.Connection = DBCon
-            CMD.CommandText = "SELECT * FROM " & tabla("ESTABLECIMIENTOS" & server.Text) & " WHERE ID= @id;"
+            CMD.CommandText = "SELECT * FROM " & TablaNombre("ESTABLECIMIENTOS" & server.Text) & " WHERE ID= @id;"
             CMD.Parameters.AddWithValue("@id", ID_ESTABLECIMIENTO.Text)
 
             CMD.CommandType = CommandType.Text

@@ -104,7 +104,7 @@ Partial Public Class Form1
     Dim versiondcpr As String
     Dim versionbd As String
     Dim enproceso2 As Boolean
-    Dim usu As String, tipo As String, tabla As String
+    Dim usu As String, tipo As String
     Dim Estado As String
     Dim inciden As String
 

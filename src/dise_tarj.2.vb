@@ -350,4 +350,10 @@ Partial Public Class dise_tarj
     Private Sub ToolStripDropDownButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripDropDownButton1.Click
 
     End Sub
+
+    Public Sub cargar_posiciones()
+    End Sub
+
+    Public Sub cargar_fuentes()
+    End Sub
 End Class

@@ -1,0 +1,3 @@
+Public Class ALTA_PROVINCIA
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Cumpleaños
+
+End Class

@@ -1,0 +1,3 @@
+Public Class DAT
+
+End Class

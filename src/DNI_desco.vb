@@ -1,0 +1,3 @@
+Public Class DNI_desco
+
+End Class

@@ -1,0 +1,3 @@
+Public Class TARj_DESCO
+
+End Class

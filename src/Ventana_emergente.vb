@@ -1,0 +1,3 @@
+Public Class Ventana_emergente
+
+End Class

@@ -1,0 +1,3 @@
+Public Class altausuario
+
+End Class

@@ -1,0 +1,3 @@
+Public Class asociar
+
+End Class

@@ -1,0 +1,3 @@
+Public Class cat_catalogo
+
+End Class

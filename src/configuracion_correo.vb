@@ -1,0 +1,3 @@
+Public Class configuracion_correo
+
+End Class

@@ -1,0 +1,3 @@
+Public Class empresas
+
+End Class

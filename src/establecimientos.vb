@@ -1,0 +1,3 @@
+Public Class establecimientos
+
+End Class

@@ -1,0 +1,3 @@
+Public Class etiquetas_Vales
+
+End Class

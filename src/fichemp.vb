@@ -1,0 +1,3 @@
+Public Class fichemp
+
+End Class

@@ -1,0 +1,3 @@
+Public Class intro_puntos
+
+End Class

@@ -1,0 +1,3 @@
+Public Class listusu
+
+End Class

@@ -1,0 +1,3 @@
+Public Class mac_anu
+
+End Class

@@ -1,0 +1,3 @@
+Public Class select_establecimiento
+
+End Class

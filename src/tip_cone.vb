@@ -1,0 +1,3 @@
+Public Class tip_cone
+
+End Class
