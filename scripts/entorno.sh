@@ -43,8 +43,12 @@ servidor() {
   fi
 }
 
-servidor propio 127.0.0.1
-mariadb --no-defaults --socket="$VAR/propio/mysqld.sock" -e "
+# SISFI_SERVIDOR da otra direccion (127.0.0.x) para un servidor propio aparte, con sus datos
+PROPIO=${SISFI_SERVIDOR:-127.0.0.1}
+NOMBRE=propio
+[ "$PROPIO" = 127.0.0.1 ] || NOMBRE=propio-$PROPIO
+servidor "$NOMBRE" "$PROPIO"
+mariadb --no-defaults --socket="$VAR/$NOMBRE/mysqld.sock" -e "
   CREATE USER IF NOT EXISTS 'sisfi'@'%' IDENTIFIED BY 'sisfi';
   GRANT ALL PRIVILEGES ON *.* TO 'sisfi'@'%';"
 

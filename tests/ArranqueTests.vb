@@ -31,7 +31,7 @@ Public Class ArranqueTests
                    Forms.Form1.Conexion()
                    Forms.Form1.DBCon.Open()
                    Assert.Equal("velnenix_sisfi_net", Forms.Form1.DBCon.Database.ToLower())
-                   Assert.Equal("127.0.0.1", Forms.Form1.DBCon.DataSource)
+                   Assert.Equal(Servidor, Forms.Form1.DBCon.DataSource)
                    Forms.Form1.DBCon.Close()
                End Sub)
     End Sub

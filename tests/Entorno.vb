@@ -133,7 +133,9 @@ Friend Module Programa
     End Property
 
     Public Const Configuracion As String = "c:\infoSISFI_NET\configuracion\"
-    Public Const ServidorPropio As String = "server=127.0.0.1;uid=sisfi;password=sisfi;"
+    ''' <summary>The own server: 127.0.0.1, or the address in SISFI_SERVIDOR (scripts/entorno.sh).</summary>
+    Public ReadOnly Servidor As String = If(Environment.GetEnvironmentVariable("SISFI_SERVIDOR"), "127.0.0.1")
+    Public ReadOnly ServidorPropio As String = "server=" & Servidor & ";uid=sisfi;password=sisfi;"
     Public Const ServidorVelnenix As String = "server=fidelidad-db.example;uid=app_owner;password=CHANGE_ME;database=velnenix_SISFI_NET;"
     Private carpetaConBase As String
 
@@ -213,7 +215,7 @@ Friend Module Programa
         Ejecutar(ServidorPropio, "DROP DATABASE IF EXISTS velnenix_SISFI_NET")
         NuevaCarpeta()
         EscribirDp("tp_p_s_n.dp", "True")
-        EscribirDp("tp_p_serv.dp", "127.0.0.1")
+        EscribirDp("tp_p_serv.dp", Servidor)
         EscribirDp("tp_p_usu.dp", "sisfi")
         EscribirDp("tp_p_pass.dp", "sisfi")
         Arrancar()
