@@ -1541,7 +1541,7 @@ Public Class CrearBD
         ' Rows 4 and 5 exist only because the loop above inserted at least 5 rows. An UPDATE that
         ' matches no row raises no error, so with fewer than 5 rows these values would stay unset
         ' without any message.
-        strconsulta = "update velnenix_SISFI_NET.CONFIGURACION" & a & " set valor ='1.32' where id = '4'"
+        strconsulta = "update velnenix_SISFI_NET.CONFIGURACION" & a & " set valor ='1.30' where id = '4'"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
