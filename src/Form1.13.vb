@@ -84,19 +84,113 @@ Partial Public Class Form1
 
 #Region "Empresas, establecimientos y categorias"
 
+    ''' <summary>
+    ''' Llena una rejilla con el resultado de una consulta (la id en la columna 0).
+    ''' </summary>
+    Private Sub llenar_rejilla(ByVal rejilla As DataGridView, ByVal cmd As MySqlCommand)
+        If DBCon IsNot Nothing Then DBCon.Close()
+        DBCon.Open()
+        cmd.Connection = DBCon
+        Dim da As New MySqlDataAdapter(cmd)
+        Dim ds As New DataSet()
+        da.Fill(ds)
+        DBCon.Close()
+        rejilla.DataSource = ds.Tables(0).DefaultView
+    End Sub
+
+    ''' <summary>
+    ''' La id que tendra la proxima fila de la tabla: MAX(id)+1, 1 si esta vacia.
+    ''' </summary>
+    Private Function siguiente_id(ByVal nombre As String) As String
+        If DBCon IsNot Nothing Then DBCon.Close()
+        DBCon.Open()
+        Dim cmd As New MySqlCommand("SELECT IFNULL(MAX(id), 0) + 1 FROM " & TablaServidor(nombre), DBCon)
+        siguiente_id = cmd.ExecuteScalar().ToString
+        DBCon.Close()
+    End Function
+
     Public Sub showgrid2()
+        llenar_rejilla(empresas.DataGrid1, New MySqlCommand("SELECT * FROM " & TablaServidor("EMPRESAS")))
+    End Sub
+
+    ''' <summary>
+    ''' Los establecimientos de la empresa escogida en la parte de alta (N_EMPRESA = su indice).
+    ''' </summary>
+    Public Sub showgrid3()
+        Dim cmd As New MySqlCommand("SELECT * FROM " & TablaServidor("ESTABLECIMIENTOS") & " WHERE N_EMPRESA = @n_empresa")
+        cmd.Parameters.AddWithValue("@n_empresa", establecimientos.nempresa.SelectedIndex.ToString)
+        llenar_rejilla(establecimientos.DataGrid1, cmd)
+    End Sub
+
+    ''' <summary>
+    ''' Lista en select_establecimiento los establecimientos de la empresa escogida ("id - NOMBRE").
+    ''' </summary>
+    Public Sub llenarESTABLECIMIENTOS()
+        select_establecimiento.nestablecimiento.Items.Clear()
+        select_establecimiento.nestablecimiento.Items.Add("Escoja Establecimiento")
+        select_establecimiento.nestablecimiento.SelectedIndex = 0
+        If DBCon IsNot Nothing Then DBCon.Close()
+        DBCon.Open()
+        Dim cmd As New MySqlCommand("SELECT * FROM " & TablaServidor("ESTABLECIMIENTOS") & " WHERE N_EMPRESA = @n_empresa", DBCon)
+        cmd.Parameters.AddWithValue("@n_empresa", select_establecimiento.nempresa.SelectedIndex.ToString)
+        Dim dbreader As IDataReader = cmd.ExecuteReader()
+        Do While dbreader.Read
+            select_establecimiento.nestablecimiento.Items.Add(dbreader("id") & " - " & dbreader("NOMBRE"))
+        Loop
+        DBCon.Close()
     End Sub
 
     Public Sub ultid2()
+        empresas.coddepartamento.Text = siguiente_id("EMPRESAS")
     End Sub
 
     Public Sub ultid3()
+        establecimientos.codseccion.Text = siguiente_id("ESTABLECIMIENTOS")
     End Sub
 
     Public Sub showgridcategorias()
+        llenar_rejilla(cat_catalogo.DataGrid1, New MySqlCommand("SELECT * FROM " & TablaServidor("CATEGORIAS")))
     End Sub
 
     Public Sub ultid_cAT__CATALOGO()
+        cat_catalogo.coddepartamento.Text = siguiente_id("CATEGORIAS")
+    End Sub
+
+    Private Sub ejecutar_orden(ByVal cmd As MySqlCommand)
+        If DBCon IsNot Nothing Then DBCon.Close()
+        DBCon.Open()
+        cmd.Connection = DBCon
+        cmd.ExecuteNonQuery()
+        DBCon.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Las altas guardan la id que muestra el formulario (ultid2, ultid3, ultid_cAT__CATALOGO).
+    ''' </summary>
+    Public Sub nuevaEMPRESA()
+        Dim cmd As New MySqlCommand("INSERT INTO " & TablaServidor("EMPRESAS") & " (id, NOMBRE, CIF, PASSWORD) VALUES (@ID, @NOMBRE, @CIF, @PASSWORD)")
+        cmd.Parameters.AddWithValue("@ID", empresas.coddepartamento.Text)
+        cmd.Parameters.AddWithValue("@NOMBRE", empresas.nempresa.Text)
+        cmd.Parameters.AddWithValue("@CIF", empresas.cif_empresa.Text)
+        cmd.Parameters.AddWithValue("@PASSWORD", empresas.pwa1_empresa.Text)
+        ejecutar_orden(cmd)
+    End Sub
+
+    Public Sub nuevoESTABLECIMIENTO()
+        Dim cmd As New MySqlCommand("INSERT INTO " & TablaServidor("ESTABLECIMIENTOS") & " (id, N_EMPRESA, NOMBRE, POBLACION, IMPORTE_PARA_1_PUNTO) VALUES (@ID, @N_EMPRESA, @NOMBRE, @POBLACION, @IMPORTE)")
+        cmd.Parameters.AddWithValue("@ID", establecimientos.codseccion.Text)
+        cmd.Parameters.AddWithValue("@N_EMPRESA", establecimientos.nempresa.SelectedIndex.ToString)
+        cmd.Parameters.AddWithValue("@NOMBRE", establecimientos.nestablecimiento.Text)
+        cmd.Parameters.AddWithValue("@POBLACION", establecimientos.poblacion_Establecimiento.Text)
+        cmd.Parameters.AddWithValue("@IMPORTE", establecimientos.euro_punto.Text)
+        ejecutar_orden(cmd)
+    End Sub
+
+    Public Sub nuevaCATEGORIA()
+        Dim cmd As New MySqlCommand("INSERT INTO " & TablaServidor("CATEGORIAS") & " (id, DESCRIPCION) VALUES (@ID, @DESCRIPCION)")
+        cmd.Parameters.AddWithValue("@ID", cat_catalogo.coddepartamento.Text)
+        cmd.Parameters.AddWithValue("@DESCRIPCION", cat_catalogo.nempresa.Text)
+        ejecutar_orden(cmd)
     End Sub
 
 #End Region
