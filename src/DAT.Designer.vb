@@ -29,7 +29,7 @@ Partial Class DAT
         '
         Me.ListBox1.Location = New System.Drawing.Point(12, 12)
         Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(420, 160)
+        Me.ListBox1.Size = New System.Drawing.Size(760, 160)
         Me.ListBox1.TabIndex = 0
         '
         'DAT
@@ -37,7 +37,7 @@ Partial Class DAT
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(444, 184)
+        Me.ClientSize = New System.Drawing.Size(784, 184)
         Me.Controls.Add(Me.ListBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.TopMost = True

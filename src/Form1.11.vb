@@ -293,7 +293,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TipoDeConexionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TipoDeConexionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TipoDeConexionToolStripMenuItem.Click
 
         If My.Settings.No_Automatico = "1" Then
             tip_cone.CheckBox1.Checked = True
@@ -318,7 +318,7 @@ Partial Public Class Form1
         tip_cone.ShowDialog()
     End Sub
 
-    Private Sub Button2_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If pwy1.Text = pwu2.Text Then
 
 
@@ -364,7 +364,7 @@ Partial Public Class Form1
         entrdat.Show()
     End Sub
 
-    Private Sub Timer9_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer9_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer9.Tick
         If tt = 50 Then
 
             DAT.Hide()

@@ -56,6 +56,10 @@ Partial Public Class Form1
         DBCon.Close()
     End Sub
 
+    Private Sub CrearBaseDeDatosToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CrearBaseDeDatosToolStripMenuItem.Click
+        CrearBD.ShowDialog()
+    End Sub
+
 #End Region
 
 #Region "Licencia y servidor de VelneNix"

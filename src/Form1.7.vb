@@ -31,7 +31,7 @@ Partial Public Class Form1
                 DBCon.Close()
             End If
             DBCon.Open()
-            CMDTEXT = "Drop database SISFI;"
+            CMDTEXT = "Drop database velnenix_SISFI_NET;"
             cmd = New MySqlCommand()
             cmd.CommandText = CMDTEXT
             cmd.CommandType = CommandType.Text
@@ -40,7 +40,7 @@ Partial Public Class Form1
             DBCon.Close()
             ' The fingerprint file is deleted after the database drop, so a failed drop leaves the
             ' fingerprints in place.
-            Kill("c:\infoSISFI_NET\SISFIhubc.fdb")
+            If File.Exists("c:\infoSISFI_NET\SISFIhubc.fdb") Then Kill("c:\infoSISFI_NET\SISFIhubc.fdb")
             ' After this message the application ends.
             Select Case idioma
                 Case 0

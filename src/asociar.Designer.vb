@@ -24,6 +24,8 @@ Partial Class asociar
     Private Sub InitializeComponent()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
+        Me.ttabla = New System.Windows.Forms.TextBox()
+        Me.pass = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.SuspendLayout()
@@ -45,6 +47,21 @@ Partial Class asociar
         Me.Label2.Size = New System.Drawing.Size(180, 13)
         Me.Label2.TabIndex = 1
         Me.Label2.Text = "Password"
+        '
+        'ttabla
+        '
+        Me.ttabla.Location = New System.Drawing.Point(200, 12)
+        Me.ttabla.Name = "ttabla"
+        Me.ttabla.Size = New System.Drawing.Size(150, 20)
+        Me.ttabla.TabIndex = 4
+        '
+        'pass
+        '
+        Me.pass.UseSystemPasswordChar = True
+        Me.pass.Location = New System.Drawing.Point(200, 43)
+        Me.pass.Name = "pass"
+        Me.pass.Size = New System.Drawing.Size(150, 20)
+        Me.pass.TabIndex = 5
         '
         'Button1
         '
@@ -69,9 +86,11 @@ Partial Class asociar
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(262, 109)
+        Me.ClientSize = New System.Drawing.Size(362, 109)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.ttabla)
+        Me.Controls.Add(Me.pass)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
@@ -84,6 +103,8 @@ Partial Class asociar
     End Sub
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ttabla As System.Windows.Forms.TextBox
+    Friend WithEvents pass As System.Windows.Forms.TextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
 End Class

@@ -260,7 +260,7 @@ Partial Class tip_cone
         '
         'Label11
         '
-        Me.Label11.AutoSize = True
+        Me.Label11.AutoSize = False
         Me.Label11.Location = New System.Drawing.Point(12, 420)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(560, 30)
@@ -269,10 +269,10 @@ Partial Class tip_cone
         '
         'Label7
         '
-        Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(12, 458)
+        Me.Label7.AutoSize = False
+        Me.Label7.Location = New System.Drawing.Point(12, 452)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(560, 56)
+        Me.Label7.Size = New System.Drawing.Size(560, 70)
         Me.Label7.TabIndex = 23
         Me.Label7.Text = ""
         '
@@ -287,7 +287,7 @@ Partial Class tip_cone
         '
         'Label9
         '
-        Me.Label9.AutoSize = True
+        Me.Label9.AutoSize = False
         Me.Label9.Location = New System.Drawing.Point(12, 553)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(560, 43)
@@ -305,7 +305,7 @@ Partial Class tip_cone
         '
         'Label13
         '
-        Me.Label13.AutoSize = True
+        Me.Label13.AutoSize = False
         Me.Label13.Location = New System.Drawing.Point(12, 635)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(560, 30)
@@ -323,7 +323,7 @@ Partial Class tip_cone
         '
         'Label15
         '
-        Me.Label15.AutoSize = True
+        Me.Label15.AutoSize = False
         Me.Label15.Location = New System.Drawing.Point(12, 704)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(560, 43)
