@@ -29,6 +29,10 @@ Partial Class Actualizacion
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
+        Me.software = New System.Windows.Forms.Label()
+        Me.version = New System.Windows.Forms.Label()
+        Me.fecha = New System.Windows.Forms.Label()
+        Me.mejoras = New System.Windows.Forms.Label()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.SuspendLayout()
@@ -80,7 +84,6 @@ Partial Class Actualizacion
         '
         'Label6
         '
-        Me.Label6.AutoSize = True
         Me.Label6.Location = New System.Drawing.Point(12, 171)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(440, 30)
@@ -96,6 +99,34 @@ Partial Class Actualizacion
         Me.Label7.Size = New System.Drawing.Size(300, 13)
         Me.Label7.TabIndex = 6
         Me.Label7.Text = "Descargando, espere por favor " & vbNewLine & "Puede tardar varios minutos ..."
+        '
+        'software
+        '
+        Me.software.Location = New System.Drawing.Point(160, 47)
+        Me.software.Name = "software"
+        Me.software.Size = New System.Drawing.Size(290, 13)
+        Me.software.TabIndex = 9
+        '
+        'version
+        '
+        Me.version.Location = New System.Drawing.Point(160, 78)
+        Me.version.Name = "version"
+        Me.version.Size = New System.Drawing.Size(290, 13)
+        Me.version.TabIndex = 10
+        '
+        'fecha
+        '
+        Me.fecha.Location = New System.Drawing.Point(160, 109)
+        Me.fecha.Name = "fecha"
+        Me.fecha.Size = New System.Drawing.Size(290, 13)
+        Me.fecha.TabIndex = 11
+        '
+        'mejoras
+        '
+        Me.mejoras.Location = New System.Drawing.Point(160, 140)
+        Me.mejoras.Name = "mejoras"
+        Me.mejoras.Size = New System.Drawing.Size(290, 28)
+        Me.mejoras.TabIndex = 12
         '
         'Button1
         '
@@ -128,6 +159,10 @@ Partial Class Actualizacion
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.software)
+        Me.Controls.Add(Me.version)
+        Me.Controls.Add(Me.fecha)
+        Me.Controls.Add(Me.mejoras)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
         Me.Name = "Actualizacion"
@@ -144,6 +179,10 @@ Partial Class Actualizacion
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents software As System.Windows.Forms.Label
+    Friend WithEvents version As System.Windows.Forms.Label
+    Friend WithEvents fecha As System.Windows.Forms.Label
+    Friend WithEvents mejoras As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
 End Class

@@ -286,7 +286,7 @@ Partial Public Class Form1
 
 
 
-    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim codigo As String
         codigo = GenerarCadena(24)
         MsgBox(codigo)
@@ -580,7 +580,7 @@ Partial Public Class Form1
         correo.ShowDialog()
     End Sub
 
-    Private Sub Timer4_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer4_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         If iad.Visible Then
             iad.Visible = False
         Else
@@ -589,23 +589,23 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox13.Click
         revisar_Actualizacion()
         Actualizacion.Show()
     End Sub
 
-    Private Sub Label23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label23.Click
         revisar_Actualizacion()
         Actualizacion.Show()
     End Sub
 
-    Private Sub Label22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label22.Click
         revisar_Actualizacion()
         Actualizacion.Show()
 
     End Sub
 
-    Private Sub P_Act_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub P_Act_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P_Act.Click
         revisar_Actualizacion()
         Actualizacion.Show()
     End Sub

@@ -173,7 +173,7 @@ Partial Public Class Form1
     ''' MAC from this computer's. Connection or query failures end the tick silently, so the check
     ''' is retried on the next tick.
     ''' </summary>
-    Private Sub Timer6_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer6_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer6.Tick
 
         Dim vx As String
         Conexion_ext()

@@ -60,24 +60,104 @@ Partial Public Class Form1
 
 #Region "Licencia y servidor de VelneNix"
 
+    ''' <summary>
+    ''' Pregunta al servidor de VelneNix por una licencia con estos cuatro datos. Si existe guarda su
+    ''' id (My.Settings.id_licencia, ID_L e ID_L.dp) y devuelve True; si no, o sin conexion, False.
+    ''' </summary>
     Public Function EXISTE_licencia(ByVal n_maquina As String, ByVal n_serie As String, ByVal email As String, ByVal empresa As String) As Boolean
-        Return False
+        Conexion_ext()
+        Try
+            dbCon_ext.Open()
+            Dim cmd As New MySqlCommand("SELECT id FROM n_licenciabdc946111b3 WHERE n_maquina = @n_maquina AND n_serie = @n_serie AND email = @email AND empresa = @empresa;", dbCon_ext)
+            cmd.Parameters.AddWithValue("@n_maquina", n_maquina)
+            cmd.Parameters.AddWithValue("@n_serie", n_serie)
+            cmd.Parameters.AddWithValue("@email", email)
+            cmd.Parameters.AddWithValue("@empresa", empresa)
+            Dim id As Object = cmd.ExecuteScalar()
+            dbCon_ext.Close()
+            If id Is Nothing Then Return False
+            My.Settings.id_licencia = id.ToString
+            ID_L.Text = My.Settings.id_licencia
+            My.Settings.Save()
+            System.IO.File.WriteAllText("c:\infoSISFI_NET\configuracion\ID_L.dp", New encriptador().EncriptarCadena(My.Settings.id_licencia))
+            Return True
+        Catch
+            Return False
+        End Try
     End Function
 
+    ''' <summary>
+    ''' Con licencia de DactilKey: vuelve a activar con los datos de esta maquina si el servidor de
+    ''' licencias lo confirma; si no, muestra registro.
+    ''' </summary>
     Private Sub regenerar_DK()
+        If EXISTE_licencia(registro.nmaquina.Text, registro.Label9.Text, My.Settings.email, My.Settings.n_empresa) = False Then
+            registro.ShowDialog()
+            Exit Sub
+        End If
+        My.Settings.n_maquina = registro.nmaquina.Text
+        My.Settings.N_serie = registro.Label9.Text
+        My.Settings.registrado = "1"
+        regi = "1"
+        My.Settings.Save()
+        Dim er As New encriptador
+        System.IO.File.WriteAllText("c:\infoSISFI_NET\configuracion\n_maq.dp", er.EncriptarCadena(My.Settings.n_maquina))
+        System.IO.File.WriteAllText("c:\infoSISFI_NET\configuracion\n_s.dp", er.EncriptarCadena(My.Settings.N_serie))
+        System.IO.File.WriteAllText("c:\infoSISFI_NET\configuracion\reg.dp", er.EncriptarCadena(My.Settings.registrado))
     End Sub
 
+    ''' <summary>
+    ''' Anota en la licencia ID_L la MAC de este equipo (x = "1" al arrancar) y pone en marcha
+    ''' Timer6, que cierra el programa si otro equipo la anota despues.
+    ''' </summary>
     Private Sub enviar_mac_uso(ByVal x As String)
+        Timer6.Enabled = True
+        If dbCon_ext IsNot Nothing Then dbCon_ext.Close()
+        dbCon_ext.Open()
+        Dim cmd As New MySqlCommand("UPDATE n_licenciabdc946111b3 SET MAC = @mac WHERE id = @id;", dbCon_ext)
+        cmd.Parameters.AddWithValue("@mac", tip_cone.mac.Text)
+        cmd.Parameters.AddWithValue("@id", ID_L.Text)
+        cmd.ExecuteNonQuery()
+        dbCon_ext.Close()
     End Sub
 
     Private Sub salir()
+        NotifyIcon1.Visible = False
+        My.Settings.Save()
     End Sub
 
     Private Function GenerarCadena(ByVal n As Integer) As String
-        Return ""
+        Dim letras As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz0123456789"
+        Dim azar As New Random
+        Dim cadena As String = ""
+        For i As Integer = 1 To n
+            cadena &= letras(azar.Next(letras.Length))
+        Next
+        Return cadena
     End Function
 
+    ''' <summary>
+    ''' Si el servidor de VelneNix ofrece una version de SISFI .NET mas nueva que versiondcpr,
+    ''' muestra P_Act y deja sus datos en Actualizacion. Los fallos de red se ignoran.
+    ''' </summary>
     Private Sub revisar_Actualizacion()
+        If dbCon_ext IsNot Nothing Then dbCon_ext.Close()
+        Try
+            dbCon_ext.Open()
+            Dim cmd As New MySqlCommand("SELECT * FROM actualizaciones WHERE software = 'SISFI .NET' ORDER BY id DESC LIMIT 1;", dbCon_ext)
+            Dim reader As IDataReader = cmd.ExecuteReader()
+            If reader.Read() AndAlso New Version(CStr(reader("version"))) > New Version(versiondcpr) Then
+                Actualizacion.software.Text = reader("software")
+                Actualizacion.version.Text = reader("version")
+                Actualizacion.fecha.Text = CDate(reader("fecha")).ToShortDateString
+                Actualizacion.mejoras.Text = reader("mejoras")
+                Actualizacion.archivo = reader("archivo")
+                P_Act.Visible = True
+            End If
+            reader.Close()
+            dbCon_ext.Close()
+        Catch
+        End Try
     End Sub
 
 #End Region
