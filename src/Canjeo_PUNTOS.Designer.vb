@@ -45,6 +45,23 @@ Partial Class Canjeo_PUNTOS
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Button16 = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
+        Me.DataGrid1 = New System.Windows.Forms.DataGridView()
+        Me.unidades = New System.Windows.Forms.TextBox()
+        Me.total = New System.Windows.Forms.Label()
+        Me.disponibles = New System.Windows.Forms.Label()
+        Me.restantes = New System.Windows.Forms.Label()
+        Me.tecla1 = New System.Windows.Forms.Button()
+        Me.tecla2 = New System.Windows.Forms.Button()
+        Me.tecla3 = New System.Windows.Forms.Button()
+        Me.tecla4 = New System.Windows.Forms.Button()
+        Me.tecla5 = New System.Windows.Forms.Button()
+        Me.tecla6 = New System.Windows.Forms.Button()
+        Me.tecla7 = New System.Windows.Forms.Button()
+        Me.tecla8 = New System.Windows.Forms.Button()
+        Me.tecla9 = New System.Windows.Forms.Button()
+        Me.tecla0 = New System.Windows.Forms.Button()
+        Me.teclaC = New System.Windows.Forms.Button()
+        CType(Me.DataGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -194,7 +211,7 @@ Partial Class Canjeo_PUNTOS
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(12, 202)
+        Me.Label5.Location = New System.Drawing.Point(12, 330)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(80, 13)
         Me.Label5.TabIndex = 16
@@ -203,7 +220,7 @@ Partial Class Canjeo_PUNTOS
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(100, 202)
+        Me.Label6.Location = New System.Drawing.Point(180, 330)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(130, 13)
         Me.Label6.TabIndex = 17
@@ -212,7 +229,7 @@ Partial Class Canjeo_PUNTOS
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(12, 233)
+        Me.Label9.Location = New System.Drawing.Point(12, 360)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(110, 13)
         Me.Label9.TabIndex = 18
@@ -221,7 +238,7 @@ Partial Class Canjeo_PUNTOS
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(130, 233)
+        Me.Label10.Location = New System.Drawing.Point(180, 360)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(110, 13)
         Me.Label10.TabIndex = 19
@@ -229,16 +246,27 @@ Partial Class Canjeo_PUNTOS
         '
         'GroupBox1
         '
-        Me.GroupBox1.Location = New System.Drawing.Point(12, 260)
+        Me.GroupBox1.Controls.Add(Me.tecla1)
+        Me.GroupBox1.Controls.Add(Me.tecla2)
+        Me.GroupBox1.Controls.Add(Me.tecla3)
+        Me.GroupBox1.Controls.Add(Me.tecla4)
+        Me.GroupBox1.Controls.Add(Me.tecla5)
+        Me.GroupBox1.Controls.Add(Me.tecla6)
+        Me.GroupBox1.Controls.Add(Me.tecla7)
+        Me.GroupBox1.Controls.Add(Me.tecla8)
+        Me.GroupBox1.Controls.Add(Me.tecla9)
+        Me.GroupBox1.Controls.Add(Me.tecla0)
+        Me.GroupBox1.Controls.Add(Me.teclaC)
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 385)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(300, 23)
+        Me.GroupBox1.Size = New System.Drawing.Size(300, 110)
         Me.GroupBox1.TabIndex = 20
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Teclas"
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(12, 291)
+        Me.Button16.Location = New System.Drawing.Point(12, 505)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(115, 23)
         Me.Button16.TabIndex = 21
@@ -247,19 +275,165 @@ Partial Class Canjeo_PUNTOS
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(135, 291)
+        Me.Button1.Location = New System.Drawing.Point(135, 505)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(115, 23)
         Me.Button1.TabIndex = 22
         Me.Button1.Text = "Cerrar"
         Me.Button1.UseVisualStyleBackColor = True
         '
+        'DataGrid1
+        '
+        Me.DataGrid1.AllowUserToAddRows = False
+        Me.DataGrid1.AllowUserToDeleteRows = False
+        Me.DataGrid1.Location = New System.Drawing.Point(12, 190)
+        Me.DataGrid1.MultiSelect = False
+        Me.DataGrid1.Name = "DataGrid1"
+        Me.DataGrid1.ReadOnly = True
+        Me.DataGrid1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGrid1.Size = New System.Drawing.Size(424, 130)
+        Me.DataGrid1.TabIndex = 23
+        '
+        'unidades
+        '
+        Me.unidades.Location = New System.Drawing.Point(100, 327)
+        Me.unidades.Name = "unidades"
+        Me.unidades.Size = New System.Drawing.Size(60, 23)
+        Me.unidades.TabIndex = 24
+        Me.unidades.Text = "1"
+        '
+        'total
+        '
+        Me.total.AutoSize = True
+        Me.total.Location = New System.Drawing.Point(320, 330)
+        Me.total.Name = "total"
+        Me.total.Size = New System.Drawing.Size(13, 13)
+        Me.total.TabIndex = 25
+        Me.total.Text = "0"
+        '
+        'disponibles
+        '
+        Me.disponibles.AutoSize = True
+        Me.disponibles.Location = New System.Drawing.Point(130, 360)
+        Me.disponibles.Name = "disponibles"
+        Me.disponibles.Size = New System.Drawing.Size(13, 13)
+        Me.disponibles.TabIndex = 26
+        Me.disponibles.Text = "0"
+        '
+        'restantes
+        '
+        Me.restantes.AutoSize = True
+        Me.restantes.Location = New System.Drawing.Point(320, 360)
+        Me.restantes.Name = "restantes"
+        Me.restantes.Size = New System.Drawing.Size(13, 13)
+        Me.restantes.TabIndex = 27
+        Me.restantes.Text = "0"
+        '
+        'tecla1
+        '
+        Me.tecla1.Location = New System.Drawing.Point(10, 25)
+        Me.tecla1.Name = "tecla1"
+        Me.tecla1.Size = New System.Drawing.Size(40, 32)
+        Me.tecla1.TabIndex = 0
+        Me.tecla1.Text = "1"
+        Me.tecla1.UseVisualStyleBackColor = True
+        '
+        'tecla2
+        '
+        Me.tecla2.Location = New System.Drawing.Point(56, 25)
+        Me.tecla2.Name = "tecla2"
+        Me.tecla2.Size = New System.Drawing.Size(40, 32)
+        Me.tecla2.TabIndex = 1
+        Me.tecla2.Text = "2"
+        Me.tecla2.UseVisualStyleBackColor = True
+        '
+        'tecla3
+        '
+        Me.tecla3.Location = New System.Drawing.Point(102, 25)
+        Me.tecla3.Name = "tecla3"
+        Me.tecla3.Size = New System.Drawing.Size(40, 32)
+        Me.tecla3.TabIndex = 2
+        Me.tecla3.Text = "3"
+        Me.tecla3.UseVisualStyleBackColor = True
+        '
+        'tecla4
+        '
+        Me.tecla4.Location = New System.Drawing.Point(148, 25)
+        Me.tecla4.Name = "tecla4"
+        Me.tecla4.Size = New System.Drawing.Size(40, 32)
+        Me.tecla4.TabIndex = 3
+        Me.tecla4.Text = "4"
+        Me.tecla4.UseVisualStyleBackColor = True
+        '
+        'tecla5
+        '
+        Me.tecla5.Location = New System.Drawing.Point(194, 25)
+        Me.tecla5.Name = "tecla5"
+        Me.tecla5.Size = New System.Drawing.Size(40, 32)
+        Me.tecla5.TabIndex = 4
+        Me.tecla5.Text = "5"
+        Me.tecla5.UseVisualStyleBackColor = True
+        '
+        'tecla6
+        '
+        Me.tecla6.Location = New System.Drawing.Point(240, 25)
+        Me.tecla6.Name = "tecla6"
+        Me.tecla6.Size = New System.Drawing.Size(40, 32)
+        Me.tecla6.TabIndex = 5
+        Me.tecla6.Text = "6"
+        Me.tecla6.UseVisualStyleBackColor = True
+        '
+        'tecla7
+        '
+        Me.tecla7.Location = New System.Drawing.Point(10, 65)
+        Me.tecla7.Name = "tecla7"
+        Me.tecla7.Size = New System.Drawing.Size(40, 32)
+        Me.tecla7.TabIndex = 6
+        Me.tecla7.Text = "7"
+        Me.tecla7.UseVisualStyleBackColor = True
+        '
+        'tecla8
+        '
+        Me.tecla8.Location = New System.Drawing.Point(56, 65)
+        Me.tecla8.Name = "tecla8"
+        Me.tecla8.Size = New System.Drawing.Size(40, 32)
+        Me.tecla8.TabIndex = 7
+        Me.tecla8.Text = "8"
+        Me.tecla8.UseVisualStyleBackColor = True
+        '
+        'tecla9
+        '
+        Me.tecla9.Location = New System.Drawing.Point(102, 65)
+        Me.tecla9.Name = "tecla9"
+        Me.tecla9.Size = New System.Drawing.Size(40, 32)
+        Me.tecla9.TabIndex = 8
+        Me.tecla9.Text = "9"
+        Me.tecla9.UseVisualStyleBackColor = True
+        '
+        'tecla0
+        '
+        Me.tecla0.Location = New System.Drawing.Point(148, 65)
+        Me.tecla0.Name = "tecla0"
+        Me.tecla0.Size = New System.Drawing.Size(40, 32)
+        Me.tecla0.TabIndex = 9
+        Me.tecla0.Text = "0"
+        Me.tecla0.UseVisualStyleBackColor = True
+        '
+        'teclaC
+        '
+        Me.teclaC.Location = New System.Drawing.Point(194, 65)
+        Me.teclaC.Name = "teclaC"
+        Me.teclaC.Size = New System.Drawing.Size(40, 32)
+        Me.teclaC.TabIndex = 10
+        Me.teclaC.Text = "C"
+        Me.teclaC.UseVisualStyleBackColor = True
+        '
         'Canjeo_PUNTOS
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(448, 326)
+        Me.ClientSize = New System.Drawing.Size(448, 540)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label20)
         Me.Controls.Add(Me.socio)
@@ -283,9 +457,15 @@ Partial Class Canjeo_PUNTOS
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Button16)
         Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.DataGrid1)
+        Me.Controls.Add(Me.unidades)
+        Me.Controls.Add(Me.total)
+        Me.Controls.Add(Me.disponibles)
+        Me.Controls.Add(Me.restantes)
         Me.Name = "Canjeo_PUNTOS"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "     Cambiar puntos"
+        CType(Me.DataGrid1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ResumeLayout(False)
@@ -315,4 +495,20 @@ Partial Class Canjeo_PUNTOS
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Button16 As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents DataGrid1 As System.Windows.Forms.DataGridView
+    Friend WithEvents unidades As System.Windows.Forms.TextBox
+    Friend WithEvents total As System.Windows.Forms.Label
+    Friend WithEvents disponibles As System.Windows.Forms.Label
+    Friend WithEvents restantes As System.Windows.Forms.Label
+    Friend WithEvents tecla1 As System.Windows.Forms.Button
+    Friend WithEvents tecla2 As System.Windows.Forms.Button
+    Friend WithEvents tecla3 As System.Windows.Forms.Button
+    Friend WithEvents tecla4 As System.Windows.Forms.Button
+    Friend WithEvents tecla5 As System.Windows.Forms.Button
+    Friend WithEvents tecla6 As System.Windows.Forms.Button
+    Friend WithEvents tecla7 As System.Windows.Forms.Button
+    Friend WithEvents tecla8 As System.Windows.Forms.Button
+    Friend WithEvents tecla9 As System.Windows.Forms.Button
+    Friend WithEvents tecla0 As System.Windows.Forms.Button
+    Friend WithEvents teclaC As System.Windows.Forms.Button
 End Class
