@@ -355,7 +355,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub BuscarPorDNIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BuscarPorDNIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuscarPorDNIToolStripMenuItem.Click
 
 
         entrdat.TIPO = 1

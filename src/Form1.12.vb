@@ -47,7 +47,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub CumpleañosDeClientesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CumpleañosDeClientesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CumpleañosDeClientesToolStripMenuItem.Click
         Cumpleaños.ShowDialog()
     End Sub
 

@@ -130,7 +130,33 @@ Partial Public Class Form1
 
 #Region "Clientes"
 
+    ''' <summary>
+    ''' Llena la lista de paises de altausuario: "Seleccione Pais" y los paises por orden de id, de
+    ''' modo que el indice es el codigo del pais. Se mantiene el pais que estaba elegido.
+    ''' </summary>
     Public Sub llenar_paises_paises()
+        Dim elegido As String = altausuario.pais.Text
+        altausuario.pais.Items.Clear()
+        altausuario.pais.Items.Add("Seleccione Pais")
+        If DBCon IsNot Nothing Then DBCon.Close()
+        DBCon.Open()
+        Dim cmd As New MySqlCommand("SELECT descripcion FROM " & TablaServidor("PAISES") & " ORDER BY id;", DBCon)
+        Dim reader As IDataReader = cmd.ExecuteReader
+        While reader.Read
+            altausuario.pais.Items.Add(reader.Item("descripcion"))
+        End While
+        DBCon.Close()
+        altausuario.pais.SelectedIndex = Math.Max(altausuario.pais.Items.IndexOf(elegido), 0)
+    End Sub
+
+    Private Sub AltaDeUsuarioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AltaDeUsuarioToolStripMenuItem.Click
+        llenar_paises_paises()
+        altausuario.ShowDialog()
+    End Sub
+
+    Private Sub ListadoDeUSUARIOSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListadoDeUSUARIOSToolStripMenuItem.Click
+        showgridbus("")
+        listusu.ShowDialog()
     End Sub
 
 #End Region

@@ -262,8 +262,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Fills the birthday grid. The width settings assume at least seven columns, and a width of 1
-    ''' effectively hides the first one. Any failure leaves the grid as it was.
+    ''' Fills the birthday grid. The width settings assume at least seven columns, and a width of 5
+    ''' (the least Mono takes) nearly hides the first one. Any failure leaves the grid as it was.
     ''' </summary>
     Public Sub llenarclientes_cumpleaños() 'CARGA EL GRID DE CUMPLEAÑOS
 
@@ -290,7 +290,7 @@ Partial Public Class Form1
             DBDS = New DataSet
             DBDA.Fill(DBDS)
             Cumpleaños.DataGrid4.DataSource = DBDS.Tables(0).DefaultView
-            Cumpleaños.DataGrid4.Columns(0).Width = 1
+            Cumpleaños.DataGrid4.Columns(0).Width = 5
             Cumpleaños.DataGrid4.Columns(1).Width = 40
             Cumpleaños.DataGrid4.Columns(2).Width = 150
             Cumpleaños.DataGrid4.Columns(3).Width = 150

@@ -30,7 +30,7 @@ Public Class alta_pais
         Form1.DBCon.Open()
 
         Dim ComandoSQL As New MySql.Data.MySqlClient.MySqlCommand
-        ComandoSQL.CommandText = "INSERT INTO paises (descripcion) values(@descripcion)"
+        ComandoSQL.CommandText = "INSERT INTO `PAISES" & Replace(Form1.server.Text, "`", "``") & "` (descripcion) values(@descripcion)"
         ComandoSQL.Parameters.AddWithValue("@descripcion", pais.Text)
         ComandoSQL.CommandType = System.Data.CommandType.Text
         ComandoSQL.Connection = Form1.DBCon
