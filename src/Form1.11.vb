@@ -462,7 +462,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub EtiquetasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EtiquetasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EtiquetasToolStripMenuItem.Click
 
         Dim contra As String = InputBox("Necesita un permiso especial para acceder a este menu." + vbNewLine + "Necesita un codigo de seguridad, Menu Restringido.", "Codigo de Acceso a Menu especial.")
         If contra = "CODIGO_DE_ACCESO" Then
@@ -514,7 +514,7 @@ Partial Public Class Form1
         etiquetas_Vales.DataGrid1.DataSource = ds.Tables(0).DefaultView
 
 
-        etiquetas_Vales.DataGrid1.Columns(0).Width = 1
+        etiquetas_Vales.DataGrid1.Columns(0).Width = 5
         etiquetas_Vales.DataGrid1.Columns(1).Width = 70
         etiquetas_Vales.DataGrid1.Columns(2).Width = 100
         etiquetas_Vales.DataGrid1.Columns(3).Width = 60
@@ -547,7 +547,7 @@ Partial Public Class Form1
         DBCon.Close()
     End Sub
 
-    Private Sub ListadoDeValesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListadoDeValesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListadoDeValesToolStripMenuItem.Click
         Dim contra As String = InputBox("Necesita un permiso especial para acceder a este menu." + vbNewLine + "Necesita un codigo de seguridad, Menu Restringido.", "Codigo de Acceso a Menu especial.")
         If contra = "CODIGO_DE_ACCESO" Then
             list_vales.ShowDialog()
@@ -564,7 +564,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub DatosDeCorreoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DatosDeCorreoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DatosDeCorreoToolStripMenuItem.Click
         correo.TextBox2.Text = My.Settings.correo_desde
         correo.TextBox1.Text = My.Settings.nombre_correo_desde
         correo.correo_desde.Text = correo.TextBox2.Text

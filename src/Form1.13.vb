@@ -150,10 +150,53 @@ Partial Public Class Form1
 
 #Region "Vales y correo"
 
+    ''' <summary>
+    ''' VALES en list_vales.DataGrid4: un filtro vacio no filtra; las fechas van sobre la creacion o,
+    ''' con CheckBox3, sobre la utilizacion; usado = con fecha de utilizacion. Totales en n_vales y
+    ''' n_puntos.
+    ''' </summary>
     Public Sub showgrid_vales(ByVal id_cliente As String, ByVal nombre As String, ByVal id_empresa As String, ByVal id_establecimiento As String)
+        Dim fecha As String = "FECHA_CREACION"
+        If list_vales.CheckBox3.Checked Then fecha = "FECHA_UTILIZACION"
+        If DBCon IsNot Nothing Then DBCon.Close()
+        DBCon.Open()
+        Dim cmd As New MySqlCommand("SELECT * FROM " & TablaServidor("VALES") & " WHERE (@cliente = '' OR VALE_USADO_POR_ID_CLIENTE = @cliente)" &
+            " AND (@nombre = '' OR VALE_USADO_POR_NOMBRE_APELLIDOS_CLIENTE LIKE CONCAT('%', @nombre, '%'))" &
+            " AND (@empresa = '' OR ID_EMPRESA = @empresa) AND (@local = '' OR ID_LOCAL = @local)" &
+            " AND (@desde = '' OR " & fecha & " >= @desde) AND (@hasta = '' OR " & fecha & " <= @hasta)" &
+            " AND ((@usados AND FECHA_UTILIZACION IS NOT NULL) OR (@no_usados AND FECHA_UTILIZACION IS NULL));", DBCon)
+        cmd.Parameters.AddWithValue("@cliente", id_cliente)
+        cmd.Parameters.AddWithValue("@nombre", nombre)
+        cmd.Parameters.AddWithValue("@empresa", id_empresa)
+        cmd.Parameters.AddWithValue("@local", id_establecimiento)
+        cmd.Parameters.AddWithValue("@desde", list_vales.fechalistados1.Text)
+        cmd.Parameters.AddWithValue("@hasta", list_vales.fechalistados2.Text)
+        cmd.Parameters.AddWithValue("@usados", list_vales.CheckBox1.Checked)
+        cmd.Parameters.AddWithValue("@no_usados", list_vales.CheckBox2.Checked)
+        Dim ds As New DataSet()
+        Dim da As New MySqlDataAdapter(cmd)
+        da.Fill(ds)
+        DBCon.Close()
+        list_vales.DataGrid4.DataSource = ds.Tables(0).DefaultView
+        Dim puntos As Double = 0
+        For Each fila As DataRow In ds.Tables(0).Rows
+            puntos += Val(fila("IMPORTE_PUNTOS") & "")
+        Next
+        list_vales.n_vales.Text = ds.Tables(0).Rows.Count & " vales"
+        list_vales.n_puntos.Text = puntos
     End Sub
 
+    ''' <summary>
+    ''' Los clientes en correo.DataGrid1, con el e-mail en la columna 1.
+    ''' </summary>
     Public Sub llenarclientes_correo()
+        If DBCon IsNot Nothing Then DBCon.Close()
+        DBCon.Open()
+        Dim da As New MySqlDataAdapter("SELECT id, EMAIL, NOMBRE, APELLIDOS FROM " & TablaServidor("USUARIOS") & ";", DBCon)
+        Dim ds As New DataSet()
+        da.Fill(ds)
+        DBCon.Close()
+        correo.DataGrid1.DataSource = ds.Tables(0).DefaultView
     End Sub
 
 #End Region

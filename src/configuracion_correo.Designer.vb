@@ -32,6 +32,7 @@ Partial Class configuracion_correo
         Me.pass_smpt = New System.Windows.Forms.TextBox()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'Label1
@@ -121,12 +122,21 @@ Partial Class configuracion_correo
         Me.CheckBox2.Text = "Usar SSL"
         Me.CheckBox2.UseVisualStyleBackColor = True
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(250, 196)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 25)
+        Me.Button1.TabIndex = 10
+        Me.Button1.Text = "Guardar"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
         'configuracion_correo
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(362, 202)
+        Me.ClientSize = New System.Drawing.Size(362, 233)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.servi_smpt)
         Me.Controls.Add(Me.Label2)
@@ -137,6 +147,7 @@ Partial Class configuracion_correo
         Me.Controls.Add(Me.pass_smpt)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.CheckBox2)
+        Me.Controls.Add(Me.Button1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "configuracion_correo"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -155,4 +166,5 @@ Partial Class configuracion_correo
     Friend WithEvents pass_smpt As System.Windows.Forms.TextBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
 End Class

@@ -104,7 +104,7 @@ Public Class correo
             mensaje.Priority = MailPriority.Normal
             For i As Integer = 0 To lvArchivos.Items.Count - 1 Step 1
 
-                Dim res As String = quitar_inicio_Cadena_origen_3(lvArchivos.Items(i).ToString)
+                Dim res As String = lvArchivos.Items(i).Text
                 ' Each file is opened here, so one missing path stops the whole send.
                 mensaje.Attachments.Add(New System.Net.Mail.Attachment(res))
 
