@@ -46,9 +46,6 @@ Public Class ValesTests
                    Limpiar()
                    Dim ids = NuevaEmpresa()
                    Ejecutar(ServidorPropio, "DELETE FROM " & T("cola_impresion"))
-                   ' Mono deja vacios al guardar los ajustes que siguen con su valor por defecto: los de
-                   ' un usuario que ya los movio.
-                   Ajustes.m_sup = "5" : Ajustes.m_izq = "5" : Ajustes.seo_entr_eti = "45"
                    Entradas.Enqueue("CODIGO_DE_ACCESO")
                    Forms.Form1.EtiquetasToolStripMenuItem.PerformClick()
                    Assert.Equal({"etiquetas_Vales"}, Abiertos)
