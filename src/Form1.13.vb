@@ -103,27 +103,92 @@ Partial Public Class Form1
 
 #Region "Articulos y diseño de tarjeta"
 
+    ''' <summary>
+    ''' Articulos de la categoria escogida en art_catalogo.nempresa (su SelectedIndex es el id) en
+    ''' DataGrid3, el ID en la primera columna; la imagen no se lista.
+    ''' </summary>
     Public Sub showgridart()
+        If Not DBCon Is Nothing Then DBCon.Close()
+        DBCon.Open()
+        Dim cmd As New MySqlCommand("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS, DESCRIPCION_EXTENDIDA FROM " & tabla("ARTICULOS") & " WHERE CATEGORIA = @categoria", DBCon)
+        cmd.Parameters.AddWithValue("@categoria", CStr(art_catalogo.nempresa.SelectedIndex))
+        Dim ds As New DataSet
+        Dim da As New MySqlDataAdapter(cmd)
+        da.Fill(ds)
+        DBCon.Close()
+        art_catalogo.DataGrid3.DataSource = ds.Tables(0).DefaultView
     End Sub
 
     Public Sub ultidART_CATALOGO()
+        If Not DBCon Is Nothing Then DBCon.Close()
+        DBCon.Open()
+        Dim cmd As New MySqlCommand("SELECT IFNULL(MAX(ID), 0) + 1 FROM " & tabla("ARTICULOS"), DBCon)
+        art_catalogo.codseccion.Text = cmd.ExecuteScalar().ToString
+        DBCon.Close()
     End Sub
 
+    ''' <summary>
+    ''' Da de alta el articulo del lado "Añadir" de art_catalogo con el id que muestra el formulario,
+    ''' con las columnas que guardarARTICULOS actualiza; la miniatura (nom2) se sube como alli.
+    ''' </summary>
     Public Sub nuevoART(ByVal id As String, ByVal archivo As String)
+        If Not DBCon Is Nothing Then DBCon.Close()
+        DBCon.Open()
+        Dim DBCommand As New MySqlCommand
+        DBCommand.CommandText = "insert into " & tabla("ARTICULOS") & " (ID, DESCRIPCION_EXTENDIDA, FILENAME, DESCRIPCION, CATEGORIA, REFERENCIA, COSTE_PUNTOS) values (@id, @desc_ext, @filename, @descripcion, @categoria, @referencia, @coste)"
+        DBCommand.Parameters.AddWithValue("@id", id)
+        DBCommand.Parameters.AddWithValue("@desc_ext", art_catalogo.desc_Ext.Text)
+        DBCommand.Parameters.AddWithValue("@filename", id & ".JPG")
+        DBCommand.Parameters.AddWithValue("@descripcion", art_catalogo.nestablecimiento.Text)
+        DBCommand.Parameters.AddWithValue("@categoria", CStr(art_catalogo.nempresa.SelectedIndex))
+        DBCommand.Parameters.AddWithValue("@referencia", art_catalogo.REF_aRT.Text)
+        DBCommand.Parameters.AddWithValue("@coste", art_catalogo.eur_punt.Text)
+        DBCommand.Connection = DBCon
+        DBCommand.ExecuteNonQuery()
+        If art_catalogo.nom2.Text <> "---" Then
+            imagenByte = imagen_Bytes(art_catalogo.nom2.Text)
+            If UpdateBD("UPDATE " & tabla("articulos") & " SET imagen = ?archivo WHERE id=" & CInt(id), imagenByte) = "1" Then
+                MsgBox("Archivo guardado")
+            Else
+                MsgBox("Archivo no se guardó")
+            End If
+        End If
+        DBCon.Close()
     End Sub
 
     Public Function imagen_Bytes(ByVal ruta As String) As Byte()
-        Return Nothing
+        Return System.IO.File.ReadAllBytes(ruta)
     End Function
 
+    ''' <summary>
+    ''' Ejecuta sql sobre DBCon ya abierta con los bytes como parametro ?archivo; devuelve el numero de
+    ''' filas afectadas como texto.
+    ''' </summary>
     Public Function UpdateBD(ByVal sql As String, ByVal archivo() As Byte) As String
-        Return "0"
+        Dim cmd As New MySqlCommand(sql, DBCon)
+        cmd.Parameters.AddWithValue("?archivo", archivo)
+        Return cmd.ExecuteNonQuery().ToString
     End Function
 
     Public Sub Bytes_imagen(ByVal imagen() As Byte, ByVal nombre As String, ByVal destino As PictureBox)
+        destino.Image = Image.FromStream(New System.IO.MemoryStream(imagen))
     End Sub
 
+    ''' <summary>
+    ''' Guarda el diseño de tarjeta actual como fila nueva de D_TAR (id MAX+1, nombre N_N_DISE): la
+    ''' fila se crea con su nombre y guardardiseno le escribe los ajustes.
+    ''' </summary>
     Public Sub nuevODISENO()
+        If Not DBCon Is Nothing Then DBCon.Close()
+        DBCon.Open()
+        Dim cmd As New MySqlCommand("SELECT IFNULL(MAX(ID), 0) + 1 FROM " & TablaServidor("D_TAR"), DBCon)
+        Dim id As String = cmd.ExecuteScalar().ToString
+        cmd = New MySqlCommand("INSERT INTO " & TablaServidor("D_TAR") & " (ID, NOMBRE) VALUES (@ID, @NOMBRE)", DBCon)
+        cmd.Parameters.AddWithValue("@ID", id)
+        cmd.Parameters.AddWithValue("@NOMBRE", dise_tarj.N_N_DISE.Text)
+        cmd.ExecuteNonQuery()
+        DBCon.Close()
+        guardardiseno(id)
     End Sub
 
 #End Region

@@ -257,11 +257,13 @@ Public Class art_catalogo
                 MsgBox("Introduzca Coste de Puntos Puntos, por favor")
             Else
                 ' The designer sets FileName to "OpenFileDialog1", so it is empty only after
-                ' Button1_Click has cleared it.
+                ' Button1_Click or a picture upload below has cleared it.
                 If OpenFileDialog1.FileName = "" Then
                     Form1.guardarARTICULOS(codseccionn.Text, Label12.Text, "No")
                 Else
                     Form1.guardarARTICULOS(codseccionn.Text, OpenFileDialog1.FileName, "Si")
+                    OpenFileDialog1.FileName = ""
+                    nom2.Text = "---"
                 End If
                 Form1.showgridart()
             End If
