@@ -83,6 +83,7 @@ Public Class art_catalogo
                     nestablecimienton.Text = dr("DESCRIPCION")
                     REF_aRTN.Text = dr("REFERENCIA")
                     euro_punton.Text = dr("COSTE_PUNTOS")
+                    desc_Extn.Text = dr("DESCRIPCION_EXTENDIDA")
                     ' The stored CATEGORIA number is used directly as the list index, so the list
                     ' order must match the stored numbers; Val("3") selects index 3.
                     nempresan.SelectedIndex = Val(dr("CATEGORIA"))
@@ -136,6 +137,7 @@ Public Class art_catalogo
                     nestablecimienton.Text = dr("DESCRIPCION")
                     REF_aRTN.Text = dr("REFERENCIA")
                     euro_punton.Text = dr("COSTE_PUNTOS")
+                    desc_Extn.Text = dr("DESCRIPCION_EXTENDIDA")
                     nempresan.SelectedIndex = Val(dr("CATEGORIA"))
 
                     guarsec.Enabled = True
@@ -182,6 +184,7 @@ Public Class art_catalogo
                     nestablecimienton.Text = dr("DESCRIPCION")
                     REF_aRTN.Text = dr("REFERENCIA")
                     euro_punton.Text = dr("COSTE_PUNTOS")
+                    desc_Extn.Text = dr("DESCRIPCION_EXTENDIDA")
                     nempresan.SelectedIndex = Val(dr("CATEGORIA"))
 
                     guarsec.Enabled = True
@@ -228,6 +231,7 @@ Public Class art_catalogo
                     nestablecimienton.Text = dr("DESCRIPCION")
                     REF_aRTN.Text = dr("REFERENCIA")
                     euro_punton.Text = dr("COSTE_PUNTOS")
+                    desc_Extn.Text = dr("DESCRIPCION_EXTENDIDA")
                     nempresan.SelectedIndex = Val(dr("CATEGORIA"))
 
                     guarsec.Enabled = True

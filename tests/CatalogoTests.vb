@@ -103,6 +103,7 @@ Public Class CatalogoTests
 
                    filas = Consultar(ServidorPropio, "SELECT * FROM " & tabla & " WHERE ID IN (@p0, @p1) ORDER BY ID", id1, id2)
                    Assert.Equal("Balon oficial", filas.Rows(0)("DESCRIPCION"))
+                   Assert.Equal("Balon de reglamento", filas.Rows(0)("DESCRIPCION_EXTENDIDA"))
                    Assert.Equal(mini2, DirectCast(filas.Rows(0)("IMAGEN"), Byte()))
                    Assert.Equal("Gorra roja", filas.Rows(1)("DESCRIPCION"))
                    Assert.True(IsDBNull(filas.Rows(1)("IMAGEN")))
