@@ -397,6 +397,27 @@ Partial Public Class Form1
         altausuario.ShowDialog()
     End Sub
 
+    ''' <summary>
+    ''' Imprime la tarjeta de un cliente con el diseño guardado (dise_tarj), con sus datos y los de la
+    ''' empresa y el establecimiento de este PC. El tipo de cliente es su cargo.
+    ''' </summary>
+    Public Sub imprimir_tarjeta_cliente(ByVal id As String, ByVal nombre As String, ByVal apellidos As String, ByVal socio As String, ByVal f_alta As String, ByVal email As String, ByVal telefono As String, ByVal tipo As String)
+        With dise_tarj
+            .cargar_posiciones()
+            .Nombre.Text = nombre
+            .Apellidos.Text = apellidos
+            .id_cliente.Text = id
+            .n_socio.Text = socio
+            .f_alta.Text = f_alta
+            .email.Text = email
+            .telefono.Text = telefono
+            .t_cliente.Text = tipo
+            .empresa.Text = EMPRESA.Text
+            .establecimiento.Text = ESTABLECIMIENTO.Text
+            .imprimir_tarjeta()
+        End With
+    End Sub
+
     Private Sub ListadoDeUSUARIOSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListadoDeUSUARIOSToolStripMenuItem.Click
         showgridbus("")
         listusu.ShowDialog()

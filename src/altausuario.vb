@@ -61,6 +61,10 @@ Public Class altausuario
         MsgBox("Datos Guardados")
     End Sub
 
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Form1.imprimir_tarjeta_cliente("", nombre.Text, apellidos.Text, socio.Text, falta.Value.ToShortDateString, email.Text, telefono.Text, cargo.Text)
+    End Sub
+
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         puntos.Enabled = CheckBox2.Checked
     End Sub

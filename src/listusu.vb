@@ -46,6 +46,10 @@ Public Class listusu
         Button2.Enabled = True
     End Sub
 
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Form1.imprimir_tarjeta_cliente(id_cliente, nombre.Text, apellidos.Text, socio.Text, fechaalta.Text, email.Text, telefono.Text, cargo.Text)
+    End Sub
+
     Private Sub modi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles modi.Click
         editar(True)
     End Sub

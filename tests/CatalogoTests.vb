@@ -170,20 +170,9 @@ Public Class CatalogoTests
                    d.Hide()
                End Sub)
 
-        Dim carpetas = {Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"), "/root/PDF", "/var/spool/cups-pdf/ANONYMOUS"}
         Dim pdf As String = Nothing, texto As String = ""
-        For intento = 1 To 60
-            For Each f In carpetas.Where(AddressOf Directory.Exists).SelectMany(Function(c) Directory.GetFiles(c, "*.pdf"))
-                If File.GetLastWriteTime(f) < desde Then Continue For
-                texto = Correr("pdftotext", """" & f & """ -")
-                If texto.Contains("Visible" & marca) Then
-                    pdf = f
-                    Exit For
-                End If
-            Next
-            If pdf IsNot Nothing Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
+        Ui.Run(Sub() pdf = Impresos(desde, "Visible" & marca).FirstOrDefault())
+        If pdf IsNot Nothing Then texto = Correr("pdftotext", """" & pdf & """ -")
         Assert.NotNull(pdf)
         Assert.DoesNotContain("Oculto" & marca, texto)
 
@@ -201,10 +190,4 @@ Public Class CatalogoTests
         File.Delete(png & ".png")
     End Sub
 
-    Private Shared Function Correr(ByVal programa As String, ByVal argumentos As String) As String
-        Dim p = System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo(programa, argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim salida = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return salida
-    End Function
 End Class

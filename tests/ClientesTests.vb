@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>
 ''' Menu Clientes: alta, listado (buscar, modificar, borrar, exportar), busqueda por DNI, DNI y
@@ -146,6 +145,27 @@ Public Class ClientesTests
                    Dim csv = File.ReadAllText(Directory.GetFiles(".").Single(Function(a) a.Contains("Informe - ") And Not antes.Contains(a)))
                    Assert.StartsWith("id;NOMBRE;APELLIDOS;", csv.TrimStart(ChrW(&HFEFF)))
                    Assert.Contains("Elena;Exportada;", csv)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImprimirTarjetaSacaLaDelClienteConElDisenoGuardado()
+        Ui.Run(Sub()
+                   ConBaseDeDatos()
+                   Dim marca = CStr(Now.Ticks Mod 100000000)
+                   NuevoCliente("Tarjeta" & marca, "Impresa", "", "")
+                   Ajustes.visi_nom = True
+                   Ajustes.visi_apell = False
+                   Ajustes.nom_x = "30" : Ajustes.nom_y = "40"
+                   Ajustes.impresora = "PDF"
+                   Dim desde = Now.AddSeconds(-1)
+                   Forms.Form1.showgridbus("Tarjeta" & marca)
+                   ClicFila(Forms.listusu.DataGrid1, 0)
+                   Pulsar(Forms.listusu.Button3)
+                   Pulsar(Forms.listusu.Button1)
+                   Dim pdf = Impresos(desde, "Tarjeta" & marca).Single()
+                   Assert.DoesNotContain("Impresa", Correr("pdftotext", """" & pdf & """ -"))
+                   Assert.Equal(New System.Drawing.Point(30, 40), Forms.dise_tarj.Nombre.Location)
                End Sub)
     End Sub
 

@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>
 ''' Empresas, establecimientos, la empresa/establecimiento de este PC y las categorias del

@@ -1,5 +1,3 @@
-Imports System.Reflection
-Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -231,6 +229,31 @@ Friend Module Programa
         boton.FindForm().Show()
         boton.PerformClick()
     End Sub
+
+    ''' <summary>What a command prints on its standard output.</summary>
+    Public Function Correr(ByVal programa As String, ByVal argumentos As String) As String
+        Dim p = Process.Start(New ProcessStartInfo(programa, argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim salida = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return salida
+    End Function
+
+    ''' <summary>
+    ''' The PDF files that CUPS's printer "PDF" wrote since desde whose text (pdftotext)
+    ''' holds marca, waiting up to 30 s for the first (run on the UI thread, the program's windows
+    ''' keep going meanwhile).
+    ''' </summary>
+    Public Function Impresos(ByVal desde As Date, ByVal marca As String) As List(Of String)
+        Dim hallados As New List(Of String)
+        Dim fin = Now.AddSeconds(30)
+        Do
+            hallados = {"/root/PDF", "/var/spool/cups-pdf/ANONYMOUS"}.Where(AddressOf Directory.Exists) _
+                .SelectMany(Function(c) Directory.GetFiles(c, "*.pdf")).Where(Function(f) File.GetLastWriteTime(f) >= desde) _
+                .Where(Function(f) Correr("pdftotext", """" & f & """ -").Contains(marca)).ToList()
+            If hallados.Count > 0 OrElse Now > fin Then Return hallados
+            Ui.Esperar(500)
+        Loop
+    End Function
 
     Public Function Sufijo() As String
         Return Ajustes.server

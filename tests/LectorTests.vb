@@ -210,14 +210,10 @@ Public Class LectorTests
                    Finally
                        Ajustes.imprimir_ticket = False
                    End Try
-                   Dim tickets As New List(Of String)
-                   For i = 1 To 40
-                       Esperar(500)
-                       tickets = Pdfs(desde).Where(Function(t) t.Contains("Ana Ruiz " & tarjeta.Trim())).ToList()
-                       If tickets.Count > 0 Then Exit For
-                   Next
+                   Dim marca = "Ana Ruiz " & tarjeta.Trim()
+                   Impresos(desde, marca)
                    Esperar(2000)
-                   tickets = Pdfs(desde).Where(Function(t) t.Contains("Ana Ruiz " & tarjeta.Trim())).ToList()
+                   Dim tickets = Impresos(desde, marca).Select(Function(f) Correr("pdftotext", """" & f & """ -")).ToList()
                    Assert.Equal(1, tickets.Count)
                    Assert.Contains("Importe compra: 20", tickets(0))
                    Assert.Contains("Puntos obtenidos: 2", tickets(0))
@@ -225,16 +221,4 @@ Public Class LectorTests
                End Sub)
     End Sub
 
-    ''' <summary>El texto de los PDF que la impresora PDF de CUPS ha escrito desde la hora dada.</summary>
-    Private Shared Function Pdfs(ByVal desde As Date) As List(Of String)
-        Dim textos As New List(Of String)
-        For Each carpeta In {"/root/PDF", "/var/spool/cups-pdf/ANONYMOUS"}.Where(Function(c) Directory.Exists(c))
-            For Each pdf In Directory.GetFiles(carpeta, "*.pdf").Where(Function(a) File.GetLastWriteTime(a) >= desde)
-                Dim p = System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                textos.Add(p.StandardOutput.ReadToEnd())
-                p.WaitForExit()
-            Next
-        Next
-        Return textos
-    End Function
 End Class

@@ -13,18 +13,6 @@ Public Class ValesTests
         Return {empresa, local}
     End Function
 
-    Private Shared Function Pdfs() As String()
-        Return {"/root/PDF", "/var/spool/cups-pdf/ANONYMOUS", Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")} _
-            .Where(Function(d) Directory.Exists(d)).SelectMany(Function(d) Directory.GetFiles(d, "*.pdf")).ToArray()
-    End Function
-
-    Private Shared Function TextoPdf(ByVal pdf As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "'" & pdf & "' -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim texto = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return texto
-    End Function
-
     <Fact>
     Public Sub LosMenusDeValesPidenElCodigoDeAcceso()
         Ui.Run(Sub()
@@ -74,7 +62,7 @@ Public Class ValesTests
                    Pulsar(v.Button1)
                    Assert.Equal("2", v.n_Eti.Text)
 
-                   Dim antes = Pdfs()
+                   Dim desde = Now.AddSeconds(-1)
                    Pulsar(v.Button2)
                    Assert.Equal("0", v.n_Eti.Text)
                    Dim vales = Consultar(ServidorPropio, "SELECT * FROM " & T("VALES") & " WHERE ID_EMPRESA = @p0 ORDER BY id", ids(0))
@@ -85,12 +73,7 @@ Public Class ValesTests
                        Assert.Equal(CInt(r("id")).ToString("00000000"), r("NUMERO_VALE"))
                    Next
                    Dim etiquetas = "VALE Nº " & vales.Rows(0)("NUMERO_VALE") & vbLf & "Vales " & ids(0) & " - Tienda" & vbLf & "50 Puntos"
-                   Dim impreso = Function() Pdfs().Except(antes).Any(Function(f) TextoPdf(f).Contains(etiquetas))
-                   Dim fin = Now.AddSeconds(30)
-                   Do While Not impreso() AndAlso Now < fin
-                       Esperar(500)
-                   Loop
-                   Assert.True(impreso())
+                   Assert.NotEmpty(Impresos(desde, etiquetas))
                    v.Hide()
 
                    Reiniciar()
