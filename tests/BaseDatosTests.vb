@@ -112,11 +112,7 @@ Public Class BaseDatosTests
         Ui.Run(Sub()
                    ConBaseDeDatos()
                    Dim referencia = Sufijo()
-                   NuevaCarpeta()
-                   EscribirDp("tp_p_s_n.dp", "True")
-                   EscribirDp("tp_p_serv.dp", Servidor)
-                   EscribirDp("tp_p_usu.dp", "sisfi")
-                   EscribirDp("tp_p_pass.dp", "sisfi")
+                   CarpetaConServidorPropio()
                    Arrancar()
                    Forms.asociar.ttabla.Text = referencia
                    Forms.asociar.pass.Text = "mala"

@@ -149,6 +149,15 @@ Friend Module Programa
         Ajustes.Reload()
     End Sub
 
+    ''' <summary>A first start in a new folder, set (its .dp files) for the own server.</summary>
+    Public Sub CarpetaConServidorPropio()
+        NuevaCarpeta()
+        EscribirDp("tp_p_s_n.dp", "True")
+        EscribirDp("tp_p_serv.dp", Servidor)
+        EscribirDp("tp_p_usu.dp", "sisfi")
+        EscribirDp("tp_p_pass.dp", "sisfi")
+    End Sub
+
     Public Sub EscribirDp(ByVal archivo As String, ByVal valor As String)
         File.WriteAllText(Configuracion & archivo, New encriptador().EncriptarCadena(valor))
     End Sub
@@ -211,11 +220,7 @@ Friend Module Programa
             Return
         End If
         Ejecutar(ServidorPropio, "DROP DATABASE IF EXISTS velnenix_SISFI_NET")
-        NuevaCarpeta()
-        EscribirDp("tp_p_s_n.dp", "True")
-        EscribirDp("tp_p_serv.dp", Servidor)
-        EscribirDp("tp_p_usu.dp", "sisfi")
-        EscribirDp("tp_p_pass.dp", "sisfi")
+        CarpetaConServidorPropio()
         Arrancar()
         Forms.CrearBD.PassS1.Text = "clave"
         Forms.CrearBD.PassS2.Text = "clave"

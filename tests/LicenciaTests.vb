@@ -24,11 +24,7 @@ Public Class LicenciaTests
     Private Shared Sub CarpetaNuevaConBase()
         ConBaseDeDatos()
         Dim suf = Sufijo()
-        NuevaCarpeta()
-        EscribirDp("tp_p_s_n.dp", "True")
-        EscribirDp("tp_p_serv.dp", Servidor)
-        EscribirDp("tp_p_usu.dp", "sisfi")
-        EscribirDp("tp_p_pass.dp", "sisfi")
+        CarpetaConServidorPropio()
         EscribirDp("serv.dp", suf)
     End Sub
 
