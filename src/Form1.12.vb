@@ -19,7 +19,7 @@ Partial Public Class Form1
             .Start()
         End With
     End Sub
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         Dim x As New Process
         With x
             .StartInfo.FileName = "http://www.vendor.example/sistema-de-puntos-sisfi-.net.php"
@@ -27,7 +27,7 @@ Partial Public Class Form1
         End With
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked = True Then
             ' This is not saved here. It persists only when My.Settings.Save runs elsewhere.
             My.Settings.no_mos_ayuda = "1"
@@ -37,7 +37,7 @@ Partial Public Class Form1
         GroupBox9.Visible = False
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
         If CheckBox4.Checked = True Then
             ayu.Visible = False
             My.Settings.no_redondeo = "1"
@@ -128,7 +128,7 @@ Partial Public Class Form1
         End If
     End Sub
     
-    Private Sub FrancesToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrancesToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FrancesToolStripMenuItem.Click
         EspañolToolStripMenuItem.CheckState = CheckState.Unchecked
         InglesToolStripMenuItem.CheckState = CheckState.Unchecked
         FrancesToolStripMenuItem.CheckState = CheckState.Checked

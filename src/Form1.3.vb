@@ -688,8 +688,10 @@ Partial Public Class Form1
                 Case "0"
                     Call idioma0()
                 Case "1"
+                    idioma = 1
                     Call idioma1()
                 Case "2"
+                    idioma = 2
                     Call idioma2()
                 Case Else
                     idioma = 0

@@ -68,7 +68,7 @@ Partial Public Class Form1
         Me.CheckBox4.Text = "Ne pas me montrer plus "
         Me.GroupBox5.Text = "Aide en ligne "
         Me.Button16.Text = " site officiel Sisfi . NET "
-        Me.GroupBox6.Text = " Aides à lancer "
+        Me.GroupBox9.Text = " Aides à lancer "
         Me.Label29.Text = " Après la création de la base de données ( base de données ) - . > ( Type de connexion ) "
         Me.Label30.Text = " 1 Bâtir une entreprise "
         Me.Label31.Text = " Allez dans le menu 'Business' et en créer un nouveau . "
@@ -359,7 +359,7 @@ Partial Public Class Form1
         l2.Label7.Text = "Laissez vide pour« tous »."
         l2.Button2.Text = "Exporter vers Excel"
         l2.Button1.Text = "Rechercher"
-        l2.Button2.Text = "Fermer"
+        l2.Button3.Text = "Fermer"
         l2 = Nothing
 
         Dim lus As listusu

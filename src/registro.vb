@@ -66,13 +66,13 @@ Public Class registro
         ' license lookup runs only after this matches.
         If nserie.Text = Label9.Text Then
             If Form1.EXISTE_licencia(nmaquina.Text, nserie.Text, email.Text, registradoa.Text) = False Then
-                ' "1" and any unknown value show Spanish, "2" French, "3" English.
+                ' "0" and any unknown value show Spanish, "1" English, "2" French.
                 Select Case Form1.idioma
-                    Case "1"
+                    Case "0"
                         MsgBox("Por favor revise los datos introducidos como Empresa, Numero de Serie, Email." + vbCrLf + vbCrLf + "No coinciden con ninguna de las licencias generadas." + vbCrLf + vbCrLf + " Necesita Conexion a Internet para ACTIVAR la licencia")
                     Case "2"
                         MsgBox("S'il vous plaît vérifier votre saisie et de la société, numéro de série, e-mail." + vbCrLf + vbCrLf + "ne correspond à aucun des licences générés." + vbCrLf + vbCrLf + "Connexion à Internet requise pour activer la licence")
-                    Case "3"
+                    Case "1"
                         MsgBox("Please check your input and Company, Serial Number, Email." + vbCrLf + vbCrLf + "do not match any of the licenses generated." + vbCrLf + vbCrLf + "Internet connection required to activate the license")
                     Case Else
                         MsgBox("Por favor revise los datos introducidos como Empresa, Numero de Serie, Email." + vbCrLf + vbCrLf + "No coinciden con ninguna de las licencias generadas." + vbCrLf + vbCrLf + " Necesita Conexion a Internet para ACTIVAR la licencia")
