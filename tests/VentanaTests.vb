@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>The main window's own jobs: languages, about, tray, start-up help panel, console.</summary>
 Public Class VentanaTests
