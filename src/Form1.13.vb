@@ -169,9 +169,9 @@ Partial Public Class Form1
 #Region "Empresas, establecimientos y categorias"
 
     ''' <summary>
-    ''' Llena una rejilla con el resultado de una consulta (la id en la columna 0).
+    ''' Llena una rejilla con el resultado de una consulta (la id en la columna 0) y lo devuelve.
     ''' </summary>
-    Private Sub llenar_rejilla(ByVal rejilla As DataGridView, ByVal cmd As MySqlCommand)
+    Private Function llenar_rejilla(ByVal rejilla As DataGridView, ByVal cmd As MySqlCommand) As DataTable
         If DBCon IsNot Nothing Then DBCon.Close()
         DBCon.Open()
         cmd.Connection = DBCon
@@ -180,12 +180,13 @@ Partial Public Class Form1
         da.Fill(ds)
         DBCon.Close()
         rejilla.DataSource = ds.Tables(0).DefaultView
-    End Sub
+        Return ds.Tables(0)
+    End Function
 
     ''' <summary>
     ''' La id que tendra la proxima fila de la tabla: MAX(id)+1, 1 si esta vacia.
     ''' </summary>
-    Private Function siguiente_id(ByVal nombre As String) As String
+    Public Function siguiente_id(ByVal nombre As String) As String
         If DBCon IsNot Nothing Then DBCon.Close()
         DBCon.Open()
         Dim cmd As New MySqlCommand("SELECT IFNULL(MAX(id), 0) + 1 FROM " & TablaServidor(nombre), DBCon)
@@ -286,23 +287,13 @@ Partial Public Class Form1
     ''' DataGrid3, el ID en la primera columna; la imagen no se lista.
     ''' </summary>
     Public Sub showgridart()
-        If Not DBCon Is Nothing Then DBCon.Close()
-        DBCon.Open()
-        Dim cmd As New MySqlCommand("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS, DESCRIPCION_EXTENDIDA FROM " & tabla("ARTICULOS") & " WHERE CATEGORIA = @categoria", DBCon)
+        Dim cmd As New MySqlCommand("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS, DESCRIPCION_EXTENDIDA FROM " & tabla("ARTICULOS") & " WHERE CATEGORIA = @categoria")
         cmd.Parameters.AddWithValue("@categoria", CStr(art_catalogo.nempresa.SelectedIndex))
-        Dim ds As New DataSet
-        Dim da As New MySqlDataAdapter(cmd)
-        da.Fill(ds)
-        DBCon.Close()
-        art_catalogo.DataGrid3.DataSource = ds.Tables(0).DefaultView
+        llenar_rejilla(art_catalogo.DataGrid3, cmd)
     End Sub
 
     Public Sub ultidART_CATALOGO()
-        If Not DBCon Is Nothing Then DBCon.Close()
-        DBCon.Open()
-        Dim cmd As New MySqlCommand("SELECT IFNULL(MAX(ID), 0) + 1 FROM " & tabla("ARTICULOS"), DBCon)
-        art_catalogo.codseccion.Text = cmd.ExecuteScalar().ToString
-        DBCon.Close()
+        art_catalogo.codseccion.Text = siguiente_id("ARTICULOS")
     End Sub
 
     ''' <summary>
@@ -357,15 +348,11 @@ Partial Public Class Form1
     ''' fila se crea con su nombre y guardardiseno le escribe los ajustes.
     ''' </summary>
     Public Sub nuevODISENO()
-        If Not DBCon Is Nothing Then DBCon.Close()
-        DBCon.Open()
-        Dim cmd As New MySqlCommand("SELECT IFNULL(MAX(ID), 0) + 1 FROM " & TablaServidor("D_TAR"), DBCon)
-        Dim id As String = cmd.ExecuteScalar().ToString
-        cmd = New MySqlCommand("INSERT INTO " & TablaServidor("D_TAR") & " (ID, NOMBRE) VALUES (@ID, @NOMBRE)", DBCon)
+        Dim id As String = siguiente_id("D_TAR")
+        Dim cmd As New MySqlCommand("INSERT INTO " & TablaServidor("D_TAR") & " (ID, NOMBRE) VALUES (@ID, @NOMBRE)")
         cmd.Parameters.AddWithValue("@ID", id)
         cmd.Parameters.AddWithValue("@NOMBRE", dise_tarj.N_N_DISE.Text)
-        cmd.ExecuteNonQuery()
-        DBCon.Close()
+        ejecutar_orden(cmd)
         guardardiseno(id)
     End Sub
 
@@ -502,15 +489,9 @@ Partial Public Class Form1
     ''' Articulos de la categoria escogida en Canjeo_PUNTOS (su id es el indice de la lista).
     ''' </summary>
     Public Sub showgridart_Canjeo()
-        If DBCon IsNot Nothing Then DBCon.Close()
-        DBCon.Open()
-        Dim cmd As New MySqlCommand("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS FROM " & TablaServidor("ARTICULOS") & " WHERE CATEGORIA = @categoria;", DBCon)
+        Dim cmd As New MySqlCommand("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS FROM " & TablaServidor("ARTICULOS") & " WHERE CATEGORIA = @categoria;")
         cmd.Parameters.AddWithValue("@categoria", CStr(Canjeo_PUNTOS.nempresa.SelectedIndex))
-        Dim da As New MySqlDataAdapter(cmd)
-        Dim ds As New DataSet()
-        da.Fill(ds)
-        DBCon.Close()
-        Canjeo_PUNTOS.DataGrid1.DataSource = ds.Tables(0).DefaultView
+        llenar_rejilla(Canjeo_PUNTOS.DataGrid1, cmd)
     End Sub
 
     ''' <summary>
@@ -518,26 +499,20 @@ Partial Public Class Form1
     ''' fechas de listfich; en blanco no filtran. Pie: cuantos, puntos obtenidos y usados.
     ''' </summary>
     Public Sub showgrid4(ByVal nombre As String, ByVal id_empresa As String, ByVal id_establecimiento As String)
-        If DBCon IsNot Nothing Then DBCon.Close()
-        DBCon.Open()
         Dim cmd As New MySqlCommand("SELECT * FROM " & TablaServidor("MOVIMIENTOS") & " WHERE USUARIO LIKE @nombre AND (@empresa = '' OR ID_EMPRESA = @empresa) AND (@establecimiento = '' OR ID_ESTABLECIMIENTO = @establecimiento) " & _
-            "AND (@desde = '' OR FECHA >= @desde) AND (@hasta = '' OR FECHA <= @hasta) ORDER BY FECHA, HORA;", DBCon)
+            "AND (@desde = '' OR FECHA >= @desde) AND (@hasta = '' OR FECHA <= @hasta) ORDER BY FECHA, HORA;")
         cmd.Parameters.AddWithValue("@nombre", "%" & nombre & "%")
         cmd.Parameters.AddWithValue("@empresa", id_empresa)
         cmd.Parameters.AddWithValue("@establecimiento", id_establecimiento)
         cmd.Parameters.AddWithValue("@desde", listfich.fechalistados1.Text)
         cmd.Parameters.AddWithValue("@hasta", listfich.fechalistados2.Text)
-        Dim da As New MySqlDataAdapter(cmd)
-        Dim ds As New DataSet()
-        da.Fill(ds)
-        DBCon.Close()
+        Dim movimientos As DataTable = llenar_rejilla(listfich.DataGrid4, cmd)
         Dim obtenidos, usados As Double
-        For Each fila As DataRow In ds.Tables(0).Rows
+        For Each fila As DataRow In movimientos.Rows
             obtenidos = obtenidos + Val(fila("PUNTOS_OBTENIDOS").ToString)
             usados = usados + Val(fila("PUNTOS_RESTADOS").ToString)
         Next
-        listfich.DataGrid4.DataSource = ds.Tables(0).DefaultView
-        listfich.n_vales.Text = ds.Tables(0).Rows.Count & " Movimientos"
+        listfich.n_vales.Text = movimientos.Rows.Count & " Movimientos"
         listfich.n_puntos.Text = obtenidos
         listfich.p_usados.Text = usados
     End Sub
@@ -558,13 +533,11 @@ Partial Public Class Form1
     Public Sub showgrid_vales(ByVal id_cliente As String, ByVal nombre As String, ByVal id_empresa As String, ByVal id_establecimiento As String)
         Dim fecha As String = "FECHA_CREACION"
         If list_vales.CheckBox3.Checked Then fecha = "FECHA_UTILIZACION"
-        If DBCon IsNot Nothing Then DBCon.Close()
-        DBCon.Open()
         Dim cmd As New MySqlCommand("SELECT * FROM " & TablaServidor("VALES") & " WHERE (@cliente = '' OR VALE_USADO_POR_ID_CLIENTE = @cliente)" &
             " AND (@nombre = '' OR VALE_USADO_POR_NOMBRE_APELLIDOS_CLIENTE LIKE CONCAT('%', @nombre, '%'))" &
             " AND (@empresa = '' OR ID_EMPRESA = @empresa) AND (@local = '' OR ID_LOCAL = @local)" &
             " AND (@desde = '' OR " & fecha & " >= @desde) AND (@hasta = '' OR " & fecha & " <= @hasta)" &
-            " AND ((@usados AND FECHA_UTILIZACION IS NOT NULL) OR (@no_usados AND FECHA_UTILIZACION IS NULL));", DBCon)
+            " AND ((@usados AND FECHA_UTILIZACION IS NOT NULL) OR (@no_usados AND FECHA_UTILIZACION IS NULL));")
         cmd.Parameters.AddWithValue("@cliente", id_cliente)
         cmd.Parameters.AddWithValue("@nombre", nombre)
         cmd.Parameters.AddWithValue("@empresa", id_empresa)
@@ -573,16 +546,12 @@ Partial Public Class Form1
         cmd.Parameters.AddWithValue("@hasta", list_vales.fechalistados2.Text)
         cmd.Parameters.AddWithValue("@usados", list_vales.CheckBox1.Checked)
         cmd.Parameters.AddWithValue("@no_usados", list_vales.CheckBox2.Checked)
-        Dim ds As New DataSet()
-        Dim da As New MySqlDataAdapter(cmd)
-        da.Fill(ds)
-        DBCon.Close()
-        list_vales.DataGrid4.DataSource = ds.Tables(0).DefaultView
+        Dim vales As DataTable = llenar_rejilla(list_vales.DataGrid4, cmd)
         Dim puntos As Double = 0
-        For Each fila As DataRow In ds.Tables(0).Rows
+        For Each fila As DataRow In vales.Rows
             puntos += Val(fila("IMPORTE_PUNTOS") & "")
         Next
-        list_vales.n_vales.Text = ds.Tables(0).Rows.Count & " vales"
+        list_vales.n_vales.Text = vales.Rows.Count & " vales"
         list_vales.n_puntos.Text = puntos
     End Sub
 
@@ -590,13 +559,7 @@ Partial Public Class Form1
     ''' Los clientes en correo.DataGrid1, con el e-mail en la columna 1.
     ''' </summary>
     Public Sub llenarclientes_correo()
-        If DBCon IsNot Nothing Then DBCon.Close()
-        DBCon.Open()
-        Dim da As New MySqlDataAdapter("SELECT id, EMAIL, NOMBRE, APELLIDOS FROM " & TablaServidor("USUARIOS") & ";", DBCon)
-        Dim ds As New DataSet()
-        da.Fill(ds)
-        DBCon.Close()
-        correo.DataGrid1.DataSource = ds.Tables(0).DefaultView
+        llenar_rejilla(correo.DataGrid1, New MySqlCommand("SELECT id, EMAIL, NOMBRE, APELLIDOS FROM " & TablaServidor("USUARIOS") & ";"))
     End Sub
 
 #End Region

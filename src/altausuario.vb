@@ -108,7 +108,7 @@ Public Class altausuario
     ''' dejaria esta ventana deshabilitada. Muestran el codigo que tendra el nuevo pais o provincia.
     ''' </summary>
     Private Sub N_PAIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles N_PAIS.Click
-        alta_pais.cod_pais.Text = Format(consulta("PAISES", "SELECT IFNULL(MAX(id), 0) + 1 FROM {0};", ""), "0000")
+        alta_pais.cod_pais.Text = Format(Val(Form1.siguiente_id("PAISES")), "0000")
         alta_pais.pais.Text = ""
         alta_pais.Show()
     End Sub
@@ -121,7 +121,7 @@ Public Class altausuario
         With ALTA_PROVINCIA
             .cod_pais.Text = cod_pais.Text
             .pais.Text = pais.Text
-            .cod_prov.Text = Format(consulta("PROVINCIAS", "SELECT IFNULL(MAX(id), 0) + 1 FROM {0};", ""), "0000")
+            .cod_prov.Text = Format(Val(Form1.siguiente_id("PROVINCIAS")), "0000")
             .prov.Text = ""
             .Show()
         End With

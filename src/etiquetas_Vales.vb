@@ -112,11 +112,10 @@ Public Class etiquetas_Vales
 
     Private Function guardar_vale(ByVal fila As DataRow) As String
         Dim s As String = Form1.server.Text
-        Form1.DBCon.Open()
-        Dim cmd As New MySqlCommand("SELECT IFNULL(MAX(id), 0) + 1 FROM VALES" & s, Form1.DBCon)
-        Dim id As Integer = cmd.ExecuteScalar
+        Dim id As Integer = Form1.siguiente_id("VALES")
         Dim numero As String = id.ToString("00000000")
-        cmd = New MySqlCommand("INSERT INTO VALES" & s & " (id, NUMERO_VALE, ID_EMPRESA, ID_LOCAL, IMPORTE_PUNTOS, FECHA_CREACION) VALUES (@id, @numero, @empresa, @local, @puntos, @fecha)", Form1.DBCon)
+        Form1.DBCon.Open()
+        Dim cmd As New MySqlCommand("INSERT INTO VALES" & s & " (id, NUMERO_VALE, ID_EMPRESA, ID_LOCAL, IMPORTE_PUNTOS, FECHA_CREACION) VALUES (@id, @numero, @empresa, @local, @puntos, @fecha)", Form1.DBCon)
         cmd.Parameters.AddWithValue("@id", id)
         cmd.Parameters.AddWithValue("@numero", numero)
         cmd.Parameters.AddWithValue("@empresa", fila("id_empresa"))
