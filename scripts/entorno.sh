@@ -9,7 +9,7 @@ VAR=${SISFI_VAR:-/var/lib/sisfi}
 if [ "$(id -u)" = 0 ]; then
   faltan=""
   for p in mono:mono-complete xvfb-run:xvfb mariadbd:mariadb-server cupsd:cups \
-           pdftoppm:poppler-utils import:imagemagick xdotool:xdotool; do
+           pdftoppm:poppler-utils import:imagemagick xdotool:xdotool xchm:xchm; do
     command -v "${p%%:*}" >/dev/null || faltan="$faltan ${p#*:}"
   done
   [ -e /usr/lib/cups/backend/cups-pdf ] || faltan="$faltan printer-driver-cups-pdf"

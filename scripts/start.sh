@@ -8,7 +8,10 @@ dotnet build "$RAIZ/src/SISFINET.vbproj" -c Release -nologo -v q
 CARPETA=${SISFI_CARPETA:-$HOME/sisfi}
 mkdir -p "$CARPETA"
 cd "$CARPETA"
-export LANG=es_ES.UTF-8
+# ? > Ayuda abre Resources/Ayuda DCP Retail.chm de la carpeta de trabajo con xchm
+mkdir -p Resources
+cp "$RAIZ/src/Resources/Ayuda DCP Retail.chm" Resources/
+export LANG=es_ES.UTF-8 MONO_HELP_VIEWER=xchm
 if [ -n "$DISPLAY" ]; then
   exec mono "$RAIZ/src/bin/Release/net48/SISFINET.exe"
 fi

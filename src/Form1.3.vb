@@ -2101,6 +2101,7 @@ nop:
 
                     End Try
                     Call UPDATE_CONFIGURACION(versionbd, 4)
+                    tvalor = "1.33"
 
             End Select
 

@@ -81,7 +81,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Rebuilds the cumple_dias table for this server suffix. It holds the active members whose
-    ''' birthday this year falls between today and today plus dias. An empty dias leaves the table
+    ''' next birthday falls between today and today plus dias. An empty dias leaves the table
     ''' truncated and the grid is not refreshed. A non-numeric dias throws at AddDays.
     ''' </summary>
     Public Sub cargar_datos_cumples(ByVal dias As String)
@@ -176,21 +176,20 @@ Partial Public Class Form1
 
             Try
                 ' Expects anacimiento as dd/MM/yyyy. For example, 25/12/1980 gives fecha3
-                ' 1980/12/25 and ano_actual <current year>/12/25. Only this year's anniversary is
-                ' compared, so a window that runs past 31 December does not reach January
-                ' birthdays.
+                ' 1980/12/25 and ano_actual <current year>/12/25.
                 fecha3 = Mid(exc_consult_5("anacimiento"), 7, 4) + "/" + Mid(exc_consult_5("anacimiento"), 4, 2) + "/" + Mid(exc_consult_5("anacimiento"), 1, 2)
                 ano_actual = Now.Year.ToString + "/" + Mid(exc_consult_5("anacimiento"), 4, 2) + "/" + Mid(exc_consult_5("anacimiento"), 1, 2)
                 ' Text is converted to Date here. An unparsable value, or 29 February in a
                 ' non-leap year, throws and the row is skipped by the empty Catch.
                 fecha_nacimiento3 = ano_actual
-
+                ' This year's birthday already past: the next one is next year's.
+                If fecha_nacimiento3 < fecha_inicio Then fecha_nacimiento3 = fecha_nacimiento3.AddYears(1)
 
                 If fecha_nacimiento3 >= fecha_inicio And fecha_nacimiento3 <= fecha_hoy2 Then
 
                     fecha_nacimiento = fecha3
 
-                    ' Whole years from the birth date to this year's birthday, which is the age
+                    ' Whole years from the birth date to the next birthday, which is the age
                     ' being reached. A birth year of 1980 counted in 2025 gives 45.
                     meses = DateDiff(DateInterval.Year, fecha_nacimiento, fecha_nacimiento3)
                     añadir_cumple(ncod, nnom & " " & cognom, email, telefono, fecha3, meses)

@@ -101,6 +101,7 @@ Public Class BaseDatosTests
                    Assert.True(Forms.DAT.Visible)
                    Assert.StartsWith("Por actualizacion de version", CStr(Forms.DAT.ListBox1.Items(0)))
                    Assert.Contains("Base de Datos Actualizada.", Forms.DAT.ListBox1.Items.Cast(Of String)())
+                   Assert.Equal("Base Datos version 1.33 - Ok", Forms.Form1.checkbd.Text)
                    Esperar(7000)
                    Assert.False(Forms.DAT.Visible)
                    Assert.True(Forms.Form1.Visible)

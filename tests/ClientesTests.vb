@@ -227,6 +227,7 @@ Public Class ClientesTests
                    ConBaseDeDatos()
                    NuevoCliente("Hoy", "Cumple", "", "", Date.Today.AddYears(-30))
                    NuevoCliente("Luego", "Cumple", "", "", Date.Today.AddDays(20).AddYears(-30))
+                   NuevoCliente("Ayer", "Cumple", "", "", Date.Today.AddDays(-1).AddYears(-30))
                    Dim clientes As New List(Of String)
                    Atender("Cumpleaños", Sub(f)
                                              Dim c = DirectCast(f, Cumpleaños)
@@ -235,12 +236,18 @@ Public Class ClientesTests
                                              For Each fila As DataGridViewRow In c.DataGrid4.Rows
                                                  clientes.Add(fila.Cells("Cliente").Value & "|" & fila.Cells("anos_cumple").Value)
                                              Next
+                                             c.dias.Text = "365"
+                                             Pulsar(c.Button1)
+                                             For Each fila As DataGridViewRow In c.DataGrid4.Rows
+                                                 clientes.Add("365:" & fila.Cells("Cliente").Value & "|" & fila.Cells("anos_cumple").Value)
+                                             Next
                                              Pulsar(c.Button2)
                                          End Sub)
                    Forms.Form1.CumpleañosDeClientesToolStripMenuItem.PerformClick()
                    Hecho()
                    Assert.Contains("Hoy Cumple|30", clientes)
                    Assert.DoesNotContain("Luego Cumple|30", clientes)
+                   Assert.Contains("365:Ayer Cumple|31", clientes)
                End Sub)
     End Sub
 
