@@ -231,22 +231,19 @@ Public Class ClientesTests
                    Dim clientes As New List(Of String)
                    Atender("Cumpleaños", Sub(f)
                                              Dim c = DirectCast(f, Cumpleaños)
-                                             c.dias.Text = "7"
-                                             Pulsar(c.Button1)
-                                             For Each fila As DataGridViewRow In c.DataGrid4.Rows
-                                                 clientes.Add(fila.Cells("Cliente").Value & "|" & fila.Cells("anos_cumple").Value)
-                                             Next
-                                             c.dias.Text = "365"
-                                             Pulsar(c.Button1)
-                                             For Each fila As DataGridViewRow In c.DataGrid4.Rows
-                                                 clientes.Add("365:" & fila.Cells("Cliente").Value & "|" & fila.Cells("anos_cumple").Value)
+                                             For Each dias In {"7", "365"}
+                                                 c.dias.Text = dias
+                                                 Pulsar(c.Button1)
+                                                 For Each fila As DataGridViewRow In c.DataGrid4.Rows
+                                                     clientes.Add(dias & ":" & fila.Cells("Cliente").Value & "|" & fila.Cells("anos_cumple").Value)
+                                                 Next
                                              Next
                                              Pulsar(c.Button2)
                                          End Sub)
                    Forms.Form1.CumpleañosDeClientesToolStripMenuItem.PerformClick()
                    Hecho()
-                   Assert.Contains("Hoy Cumple|30", clientes)
-                   Assert.DoesNotContain("Luego Cumple|30", clientes)
+                   Assert.Contains("7:Hoy Cumple|30", clientes)
+                   Assert.DoesNotContain("7:Luego Cumple|30", clientes)
                    Assert.Contains("365:Ayer Cumple|31", clientes)
                End Sub)
     End Sub
