@@ -33,10 +33,9 @@ Public Class CrearBD
             MsgBox("Codigo Erroneo")
             Exit Sub
         End If
-        ' This comparison is also case-insensitive under Option Compare Text: "Abc" and "ABC"
-        ' count as matching, and the text of PassS1 is what gets stored everywhere below. Two
-        ' empty boxes also match, so an empty password passes this check.
-        If PassS2.Text <> PassS1.Text Then
+        ' String.Equals compares case by case, whatever Option Compare says, and an empty
+        ' password is refused. The text of PassS1 is what gets stored everywhere below.
+        If Not String.Equals(PassS2.Text, PassS1.Text) Or PassS1.Text = "" Then
             MsgBox("Los passwords no coinciden")
             Exit Sub
         End If
@@ -93,20 +92,20 @@ Public Class CrearBD
             OKDB = False
 
         End Try
+        If OKDB = False Then Exit Sub
 
 
         PB.Value = 10
 
-        ' CREATE DATABASE runs only in own-server mode. It fails when velnenix_SISFI_NET already
-        ' exists on that server, and the method then ends before any table is made, with settings
-        ' and files untouched.
+        ' CREATE DATABASE runs only in own-server mode. When velnenix_SISFI_NET already exists on
+        ' that server, IF NOT EXISTS keeps it, and the new tables join it under their own suffix.
         If My.Settings.tp_p_si_o_no = True Then
 
             Dim consulta As String
 
             ' The database name is the same for every run. Separate setups on one server are kept
             ' apart only by the table suffix.
-            consulta = "CREATE DATABASE `velnenix_SISFI_NET`;"
+            consulta = "CREATE DATABASE IF NOT EXISTS `velnenix_SISFI_NET`;"
 
 
             Dim comand As MySqlCommand
@@ -128,7 +127,7 @@ Public Class CrearBD
             Catch ex As Exception
 
                 MsgBox("Error de Conexion. " & ex.ToString)
-
+                conexBD.Close()
                 Exit Sub
 
             End Try
@@ -146,7 +145,7 @@ Public Class CrearBD
         ' commits every CREATE and ALTER on its own, and none of these calls is inside a Try. An
         ' error part way therefore leaves the tables and columns made so far under this suffix,
         ' and the exception leaves the handler.
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`cola_impresion" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`cola_impresion" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         Dim myComando As New MySqlCommand
         myComando.CommandText = strconsulta
@@ -182,7 +181,7 @@ Public Class CrearBD
         myComando.Connection = conexBD
         myComando.ExecuteNonQuery()
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`USUARIOS" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`USUARIOS" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -356,7 +355,7 @@ Public Class CrearBD
 
         PB.Value = 30
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`VALES" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`VALES" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -430,7 +429,7 @@ Public Class CrearBD
 
         PB.Value = 40
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`PAISES" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`PAISES" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -466,7 +465,7 @@ Public Class CrearBD
         myComando.ExecuteNonQuery()
 
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`PROVINCIAS" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`PROVINCIAS" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -900,7 +899,7 @@ Public Class CrearBD
         ' TAMA_FUEN_ prefixes plus the _X and _Y suffixes. The exception is C_B_NS, which has only
         ' VISI_, _X and _Y. All of them are varchar(80), so positions and sizes are kept as text.
         ' A new field follows the same set.
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`D_TAR" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`D_TAR" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -1342,7 +1341,7 @@ Public Class CrearBD
 
         PB.Value = 70
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`CATEGORIAS" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`CATEGORIAS" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -1359,7 +1358,7 @@ Public Class CrearBD
         myComando.ExecuteNonQuery()
 
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`ARTICULOS" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`ARTICULOS" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -1427,7 +1426,7 @@ Public Class CrearBD
 
         PB.Value = 80
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`EMPRESAS" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`EMPRESAS" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -1461,7 +1460,7 @@ Public Class CrearBD
 
         PB.Value = 85
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`ESTABLECIMIENTOS" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`ESTABLECIMIENTOS" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -1503,7 +1502,7 @@ Public Class CrearBD
 
         PB.Value = 90
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`CONFIGURACION" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`CONFIGURACION" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -1564,7 +1563,7 @@ Public Class CrearBD
 
         PB.Value = 95
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`MOVIMIENTOS" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`MOVIMIENTOS" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -1713,7 +1712,7 @@ Public Class CrearBD
 
         ' No foreign keys are declared on any table, so LINEAS_PEDIDO can be created before
         ' PEDIDOS, and the server does not check ID_Pedido against PEDIDOS.
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`LINEAS_PEDIDO" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`LINEAS_PEDIDO" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta
@@ -1773,7 +1772,7 @@ Public Class CrearBD
         myComando.Connection = conexBD
         myComando.ExecuteNonQuery()
 
-        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`PEDIDOS" & a & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        strconsulta = "CREATE TABLE `velnenix_SISFI_NET`.`PEDIDOS" & a & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         myComando = New MySqlCommand
         myComando.CommandText = strconsulta

@@ -346,7 +346,8 @@ Partial Public Class Form1
                     MsgBox("Archivo no se guardó")
                 End If
                 DBCon.Close()
-            Catch
+            Catch ex As Exception
+                MsgBox("Archivo no se guardó. " & ex.Message)
             End Try
         End With
     End Sub

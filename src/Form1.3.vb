@@ -1048,7 +1048,7 @@ nop:
 
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.2", 4)
                     tvalor = "1.2"
                     GoTo nop
                 Case "1.2"
@@ -1065,7 +1065,7 @@ nop:
                     SQLADD.Connection = DBCon
                     SQLADD.ExecuteNonQuery()
 
-                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`D_TAR" + server.Text + "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`D_TAR" + server.Text + "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
                     SQLADD.CommandType = CommandType.Text
                     SQLADD.Connection = DBCon
                     SQLADD.ExecuteNonQuery()
@@ -1338,7 +1338,7 @@ nop:
 
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.21", 4)
                     tvalor = "1.21"
                     GoTo nop
                 Case "1.21"
@@ -1366,7 +1366,7 @@ nop:
 
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.22", 4)
                     tvalor = "1.22"
                     GoTo nop
                 Case "1.22"
@@ -1396,7 +1396,7 @@ nop:
 
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.23", 4)
                     tvalor = "1.23"
                     GoTo nop
                 Case "1.23"
@@ -1413,7 +1413,7 @@ nop:
                     SQLADD.ExecuteNonQuery()
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.24", 4)
                     tvalor = "1.24"
                     GoTo nop
                 Case "1.24"
@@ -1441,7 +1441,7 @@ nop:
                     SQLADD.ExecuteNonQuery()
 
 
-                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`PAISES" + server.Text + "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`PAISES" + server.Text + "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
                     SQLADD.CommandType = CommandType.Text
                     SQLADD.Connection = DBCon
                     SQLADD.ExecuteNonQuery()
@@ -1461,7 +1461,7 @@ nop:
                     SQLADD.Connection = DBCon
                     SQLADD.ExecuteNonQuery()
 
-                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`PROVINCIAS" + server.Text + "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`PROVINCIAS" + server.Text + "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
                     SQLADD.CommandType = CommandType.Text
                     SQLADD.Connection = DBCon
                     SQLADD.ExecuteNonQuery()
@@ -1734,7 +1734,7 @@ nop:
                     SQLADD.ExecuteNonQuery()
 
 
-                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`VALES" + server.Text + "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`VALES" + server.Text + "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
                     SQLADD.CommandType = CommandType.Text
                     SQLADD.Connection = DBCon
                     SQLADD.ExecuteNonQuery()
@@ -1771,7 +1771,7 @@ nop:
                     SQLADD.ExecuteNonQuery()
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.25", 4)
                     tvalor = "1.25"
                     GoTo nop
                 Case "1.25"
@@ -1783,7 +1783,7 @@ nop:
                     DBCon.Open()
 
                     Dim SQLADD As New MySql.Data.MySqlClient.MySqlCommand
-                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`cola_impresion" + server.Text + "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`cola_impresion" + server.Text + "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
                     SQLADD.CommandType = CommandType.Text
                     SQLADD.Connection = DBCon
                     SQLADD.ExecuteNonQuery()
@@ -1804,7 +1804,7 @@ nop:
                     SQLADD.ExecuteNonQuery()
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.26", 4)
                     tvalor = "1.26"
                     GoTo nop
                 Case "1.26"
@@ -1827,7 +1827,7 @@ nop:
                     SQLADD.ExecuteNonQuery()
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.27", 4)
                     tvalor = "1.27"
                     GoTo nop
                 Case "1.27"
@@ -1857,7 +1857,7 @@ nop:
                     End Try
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.28", 4)
                     tvalor = "1.28"
                     GoTo nop
                 Case "1.28"
@@ -1876,7 +1876,7 @@ nop:
 
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.29", 4)
                     tvalor = "1.29"
                     GoTo nop
                 Case "1.29"
@@ -1888,7 +1888,7 @@ nop:
                     DBCon.Open()
 
                     Dim SQLADD As New MySql.Data.MySqlClient.MySqlCommand
-                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`LINEAS_PEDIDO" + server.Text + "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`LINEAS_PEDIDO" + server.Text + "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
                     SQLADD.CommandType = CommandType.Text
                     SQLADD.Connection = DBCon
                     SQLADD.ExecuteNonQuery()
@@ -1916,7 +1916,7 @@ nop:
                     SQLADD.CommandType = CommandType.Text
                     SQLADD.Connection = DBCon
                     SQLADD.ExecuteNonQuery()
-                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`PEDIDOS" + server.Text + "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+                    SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`PEDIDOS" + server.Text + "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
                     SQLADD.CommandType = CommandType.Text
                     SQLADD.Connection = DBCon
                     SQLADD.ExecuteNonQuery()
@@ -1971,7 +1971,7 @@ nop:
 
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.30", 4)
                     tvalor = "1.30"
                     GoTo nop
                 Case "1.30"
@@ -1986,7 +1986,7 @@ nop:
                     Try
 
 
-                        SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`cumple_dias" + server.Text + "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+                        SQLADD.CommandText = "CREATE TABLE `velnenix_SISFI_NET`.`cumple_dias" + server.Text + "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
                         SQLADD.CommandType = CommandType.Text
                         SQLADD.Connection = DBCon
                         SQLADD.ExecuteNonQuery()
@@ -2056,7 +2056,7 @@ nop:
 
                     DBCon.Close()
 
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.31", 4)
                     tvalor = "1.31"
                     GoTo nop
                 Case "1.31"
@@ -2078,7 +2078,7 @@ nop:
                     Catch ex As Exception
 
                     End Try
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.32", 4)
                     tvalor = "1.32"
                     GoTo nop
                 Case "1.32"
@@ -2100,7 +2100,7 @@ nop:
                     Catch ex As Exception
 
                     End Try
-                    Call UPDATE_CONFIGURACION(versionbd, 4)
+                    Call UPDATE_CONFIGURACION("1.33", 4)
                     tvalor = "1.33"
 
             End Select

@@ -291,6 +291,7 @@ Partial Public Class Form1
         Dim strEdificio As Object
         Dim WFila As Object
         Dim Wcolores As Object
+        Dim celda As String
 
         ' The current time becomes the file name. "/" and ":" are not allowed in Windows file
         ' names, so a time of 14:30:05 becomes 14-30-05.
@@ -332,7 +333,10 @@ Partial Public Class Form1
         For WFila = 0 To i - 1
 
             For Wcolores = 0 To a - 1
-                strEdificio = strEdificio & datgr.Item(Wcolores, WFila).Value & ";"
+                ' A value holding ";" or a quote goes between quotes, its quotes doubled.
+                celda = datgr.Item(Wcolores, WFila).Value & ""
+                If celda.Contains(";") Or celda.Contains("""") Then celda = """" & Replace(celda, """", """""") & """"
+                strEdificio = strEdificio & celda & ";"
             Next
             ' Drops the trailing ";" from each data row.
             strEdificio = Mid(strEdificio, 1, strEdificio.ToString.Length - 1)

@@ -192,7 +192,7 @@ Partial Public Class Form1
             .Label22.Text = "Codigo Provincia"
             .Label21.Text = "Provincia"
             .Label16.Text = "Poblacion"
-            .Label19.Text = "Codigo Postal"
+            .Label17.Text = "Codigo Postal"
             .Label13.Text = "Direccion"
             .Label12.Text = "Sexo"
             .Label23.Text = "Año/Mes/Dia"
@@ -255,7 +255,7 @@ Partial Public Class Form1
         With establecimientos
             .Text = "     Establecimientos"
             .Label1.Text = "Empresa"
-            .Label2.Text = "Codigo establecimiento"
+            .Label7.Text = "Codigo establecimiento"
             .Label3.Text = "Nombre del establecimiento"
             .Label2.Text = "Poblacion del establecimiento"
             ' Label8 and Label9 carry the same text, and so do Label3 and Label4. Label11 tells
@@ -401,7 +401,7 @@ Partial Public Class Form1
             .Button3.Text = "Seleccionar impresora"
             .Label6.Text = "Impresora"
             .CheckBox3.Text = "No redondear en la asignacion de puntos"
-            .CheckBox2.Text = "Ayuda"
+            .GroupBox2.Text = "Ayuda"
             .Label12.Text = "Servidor"
             .Label11.Text = "Si se va a conectar en modo local ó a un servidor web suyo seleccione 'Servidor propio o local'. Seleccione 'Servidor Velnenix' solo si Velnenix se lo pidió expresamente."
             .Label8.Text = "Datos de conexión"

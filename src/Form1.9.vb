@@ -160,11 +160,11 @@ Partial Public Class Form1
         Dim e As empleact
         e = empleact
 
-        e.Label1.Text = "Empleados Trabajando Actualemente"
-        e.Label2.Text = "Empleados Ausentes Actualmente"
+        e.Label1.Text = "Employés au travail actuellement"
+        e.Label2.Text = "Employés absents actuellement"
 
-        e.Button1.Text = "Actualizar"
-        e.Button2.Text = "Cerrar"
+        e.Button1.Text = "Actualiser"
+        e.Button2.Text = "Fermer"
 
         e = Nothing
 
@@ -242,7 +242,7 @@ Partial Public Class Form1
         altau.Label21.Text = "Province"
 
         altau.Label16.Text = "Lie de residence"
-        altau.Label19.Text = "Zip"
+        altau.Label17.Text = "Zip"
         altau.Label13.Text = "Adresse"
         altau.Label12.Text = "Sex"
 
@@ -309,7 +309,7 @@ Partial Public Class Form1
         est = establecimientos
         est.Text = " Établissements "
         est.Label1.Text = "Société"
-        est.Label2.Text = " établissement Code"
+        est.Label7.Text = " établissement Code"
         est.Label3.Text = " nom "
         est.Label2.Text = " Lieu de la création "
         est.Label8.Text = " Montant à consommer pour obtenir un point "
@@ -462,7 +462,7 @@ Partial Public Class Form1
         tp.Label6.Text = "Version"
         tp.CheckBox3.Text = "Pas de tour dans l'attribution des points"
 
-        tp.CheckBox2.Text = " Aide "
+        tp.GroupBox2.Text = " Aide "
         tp.Label12.Text = "Serveur"
         tp.Label11.Text = " Si vous étiez de se connecter localement à un serveur web ou choisir son 'propre serveur ou local' . Sélectionnez Velnenix 'Serveur de Velnenix que si la demande expresse . "
         tp.Label8.Text = "Connexion"

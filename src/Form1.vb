@@ -14,10 +14,10 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Declare without Ansi, Unicode or Auto marshals strings as ANSI, which matches the
-    ''' GetVolumeInformationA export named in Alias. Code in this class calls it as
-    ''' GetVolumeSerialNumber, so a search for the Win32 name will not find the call sites.
+    ''' GetVolumeInformationA export named in Alias. Sizes, flags and the result are 32-bit
+    ''' (DWORD, BOOL), and the serial number, length and flags come back through ByRef.
     ''' </summary>
-    Private Declare Function GetVolumeSerialNumber Lib "kernel32" Alias "GetVolumeInformationA" (ByVal lpRootPathName As String, ByVal lpVolumeNameBuffer As String, ByVal nVolumeNameSize As Long, ByVal lpVolumeSerialNumber As Long, ByVal lpMaximumComponentLength As Long, ByVal lpFileSystemFlags As Long, ByVal lpFileSystemNameBuffer As String, ByVal nFileSystemNameSize As Long) As Long
+    Private Declare Function GetVolumeSerialNumber Lib "kernel32" Alias "GetVolumeInformationA" (ByVal lpRootPathName As String, ByVal lpVolumeNameBuffer As String, ByVal nVolumeNameSize As Integer, ByRef lpVolumeSerialNumber As Integer, ByRef lpMaximumComponentLength As Integer, ByRef lpFileSystemFlags As Integer, ByVal lpFileSystemNameBuffer As String, ByVal nFileSystemNameSize As Integer) As Integer
     ''' <summary>
     ''' String fields start as Nothing, not as an empty string. VB's = operator treats Nothing and
     ''' "" as equal, but calling a member such as Length or Trim on an unassigned field throws

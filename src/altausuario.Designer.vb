@@ -63,6 +63,7 @@ Partial Class altausuario
         Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Label16 = New System.Windows.Forms.Label()
+        Me.Label17 = New System.Windows.Forms.Label()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.puntos = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
@@ -431,6 +432,15 @@ Partial Class altausuario
         Me.Label16.TabIndex = 40
         Me.Label16.Text = "Poblacion"
         '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Visible = False
+        Me.Label17.Location = New System.Drawing.Point(394, 264)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(110, 13)
+        Me.Label17.Text = "Codigo Postal"
+        '
         'CheckBox2
         '
         Me.CheckBox2.Location = New System.Drawing.Point(12, 291)
@@ -523,6 +533,7 @@ Partial Class altausuario
         Me.Controls.Add(Me.RadioButton2)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Label16)
+        Me.Controls.Add(Me.Label17)
         Me.Controls.Add(Me.CheckBox2)
         Me.Controls.Add(Me.puntos)
         Me.Controls.Add(Me.Button1)
@@ -576,6 +587,7 @@ Partial Class altausuario
     Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents puntos As System.Windows.Forms.TextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button

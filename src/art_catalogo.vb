@@ -59,6 +59,8 @@ Public Class art_catalogo
             Return
         End If
         Dim item = DataGrid3.Rows(e.RowIndex).Cells(0).Value
+        OpenFileDialog1.FileName = ""
+        nom2.Text = "---"
         Dim dr As IDataReader
         Dim cmd As MySqlCommand
         Dim bOK As Boolean = True
@@ -93,8 +95,8 @@ Public Class art_catalogo
                     MessageBox.Show(ex.Message)
                     Exit Sub
                 End Try
-                ' A NULL FILENAME throws to the outer Catch, which ends the loop silently.
-                Label12.Text = dr("FILENAME")
+                ' A NULL FILENAME reads as "".
+                Label12.Text = dr("FILENAME").ToString
 
                 Try
                     ' A NULL imagen fails the DirectCast and just clears the picture.
@@ -104,7 +106,8 @@ Public Class art_catalogo
                     PictureBox2.Image = Nothing
                 End Try
             Loop
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Form1.DBCon.Close()
     End Sub
@@ -117,6 +120,8 @@ Public Class art_catalogo
             Return
         End If
         Dim item = DataGrid3.Rows(e.RowIndex).Cells(0).Value
+        OpenFileDialog1.FileName = ""
+        nom2.Text = "---"
         Dim dr As IDataReader
         Dim cmd As MySqlCommand
         Dim bOK As Boolean = True
@@ -145,7 +150,7 @@ Public Class art_catalogo
                     MessageBox.Show(ex.Message)
                     Exit Sub
                 End Try
-                Label12.Text = dr("FILENAME")
+                Label12.Text = dr("FILENAME").ToString
 
                 Try
                     Dim arrImage() As Byte = DirectCast(dr("imagen"), Byte())
@@ -154,7 +159,8 @@ Public Class art_catalogo
                     PictureBox2.Image = Nothing
                 End Try
             Loop
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Form1.DBCon.Close()
     End Sub
@@ -164,6 +170,8 @@ Public Class art_catalogo
             Return
         End If
         Dim item = DataGrid3.Rows(e.RowIndex).Cells(0).Value
+        OpenFileDialog1.FileName = ""
+        nom2.Text = "---"
         Dim dr As IDataReader
         Dim cmd As MySqlCommand
         Dim bOK As Boolean = True
@@ -192,7 +200,7 @@ Public Class art_catalogo
                     MessageBox.Show(ex.Message)
                     Exit Sub
                 End Try
-                Label12.Text = dr("FILENAME")
+                Label12.Text = dr("FILENAME").ToString
 
                 Try
                     Dim arrImage() As Byte = DirectCast(dr("imagen"), Byte())
@@ -201,7 +209,8 @@ Public Class art_catalogo
                     PictureBox2.Image = Nothing
                 End Try
             Loop
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Form1.DBCon.Close()
     End Sub
@@ -211,6 +220,8 @@ Public Class art_catalogo
             Return
         End If
         Dim item = DataGrid3.Rows(e.RowIndex).Cells(0).Value
+        OpenFileDialog1.FileName = ""
+        nom2.Text = "---"
         Dim dr As IDataReader
         Dim cmd As MySqlCommand
         Dim bOK As Boolean = True
@@ -239,7 +250,7 @@ Public Class art_catalogo
                     MessageBox.Show(ex.Message)
                     Exit Sub
                 End Try
-                Label12.Text = dr("FILENAME")
+                Label12.Text = dr("FILENAME").ToString
 
                 Try
                     Dim arrImage() As Byte = DirectCast(dr("imagen"), Byte())
@@ -248,7 +259,8 @@ Public Class art_catalogo
                     PictureBox2.Image = Nothing
                 End Try
             Loop
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Form1.DBCon.Close()
     End Sub
@@ -260,8 +272,8 @@ Public Class art_catalogo
             If euro_punton.Text = "" Then
                 MsgBox("Introduzca Coste de Puntos Puntos, por favor")
             Else
-                ' The designer sets FileName to "OpenFileDialog1", so it is empty only after
-                ' Button1_Click or a picture upload below has cleared it.
+                ' The designer sets FileName to "OpenFileDialog1"; loading a row, Button1_Click and
+                ' a picture upload below clear it, so a picture is only sent for the shown row.
                 If OpenFileDialog1.FileName = "" Then
                     Form1.guardarARTICULOS(codseccionn.Text, Label12.Text, "No")
                 Else

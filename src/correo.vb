@@ -36,18 +36,28 @@ Public Class correo
                 emailact = Mid(txtEmail.Text, ini2, final2)
                 Try
                     mensaje.Bcc.Add(emailact)
-                Catch
-
+                Catch ex As Exception
+                    ' An empty part (a leading ";") is skipped; a wrong address stops the send.
+                    If emailact <> "" Then
+                        Label8.Text = "ERROR: " & emailact & " - " & ex.Message
+                        ProgressBar1.Visible = False
+                        Exit Sub
+                    End If
                 End Try
 
                 ini2 = i + 1
                 final2 = 0
             ElseIf i = conta_corr Then
-                ' The last part has not been counted yet, hence final2 + 1. It is added outside
-                ' the Try, so an invalid last address throws out of enviar_emais and nothing is
-                ' sent. A trailing ";" means this branch is never reached.
+                ' The last part has not been counted yet, hence final2 + 1. An invalid last
+                ' address stops the send. A trailing ";" means this branch is never reached.
                 emailact = Mid(txtEmail.Text, ini2, final2 + 1)
-                mensaje.Bcc.Add(emailact)
+                Try
+                    mensaje.Bcc.Add(emailact)
+                Catch ex As Exception
+                    Label8.Text = "ERROR: " & emailact & " - " & ex.Message
+                    ProgressBar1.Visible = False
+                    Exit Sub
+                End Try
             Else
                 final2 = final2 + 1
             End If
@@ -71,15 +81,26 @@ Public Class correo
                 emailact2 = Mid(cc.Text, ini3, final3)
                 Try
                     mensaje.CC.Add(emailact2)
-                Catch
-
+                Catch ex As Exception
+                    ' An empty part (a leading ";") is skipped; a wrong address stops the send.
+                    If emailact2 <> "" Then
+                        Label8.Text = "ERROR: " & emailact2 & " - " & ex.Message
+                        ProgressBar1.Visible = False
+                        Exit Sub
+                    End If
                 End Try
 
                 ini3 = ii + 1
                 final3 = 0
             ElseIf ii = conta_corr2 Then
                 emailact2 = Mid(cc.Text, ini3, final3 + 1)
-                mensaje.CC.Add(emailact2)
+                Try
+                    mensaje.CC.Add(emailact2)
+                Catch ex As Exception
+                    Label8.Text = "ERROR: " & emailact2 & " - " & ex.Message
+                    ProgressBar1.Visible = False
+                    Exit Sub
+                End Try
             Else
                 final3 = final3 + 1
             End If
@@ -130,6 +151,12 @@ Public Class correo
         Catch ex As Exception
             Label8.Text = "ERROR: " & ex.Message
             Form1.enviar_error("SISFI  " & ex.ToString)
+        Finally
+            ' Clear alone leaves the attached files open.
+            For Each adjunto As Attachment In mensaje.Attachments
+                adjunto.Dispose()
+            Next
+            mensaje.Attachments.Clear()
         End Try
 
 
@@ -227,13 +254,13 @@ Public Class correo
         Else
             Dim crear_sublinea As Object = DataGrid1.Rows(e.RowIndex).Cells(1).Value
             ' Column 1 holds the address. Selecting a cell appends ";address", and deselecting it
-            ' removes every such occurrence.
+            ' removes every whole occurrence, not the start of a longer address.
             If DataGrid1.Rows(e.RowIndex).Cells(1).Selected Then
 
                 correos.Text = correos.Text & ";" & crear_sublinea
 
             Else
-                correos.Text = Replace(correos.Text, ";" & crear_sublinea, "")
+                correos.Text = System.Text.RegularExpressions.Regex.Replace(correos.Text, System.Text.RegularExpressions.Regex.Escape(";" & crear_sublinea) & "(?=;|$)", "")
             End If
         End If
     End Sub

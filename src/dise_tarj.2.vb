@@ -201,8 +201,7 @@ Partial Public Class dise_tarj
         Command.CommandText = "SELECT * FROM `D_TAR" + Form1.server.Text.Replace("`", "``") & "` WHERE `ID`='" & disenos.SelectedIndex & "';"
         Command.CommandType = CommandType.Text
 
-        ' Errors from the query itself are swallowed here. The connection is then closed below
-        ' with no message shown.
+        ' An error from the query itself shows its message, and the connection is closed below.
         Try
             Reader = Command.ExecuteReader()
             While Reader.Read()
@@ -291,11 +290,13 @@ Partial Public Class dise_tarj
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Form1.DBCon.Close()
                     Exit Sub
                 End Try
             End While
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Form1.DBCon.Close()
 

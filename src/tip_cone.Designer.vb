@@ -52,6 +52,7 @@ Partial Class tip_cone
         Me.Label13 = New System.Windows.Forms.Label()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -330,6 +331,13 @@ Partial Class tip_cone
         Me.Label15.TabIndex = 29
         Me.Label15.Text = ""
         '
+        'GroupBox2
+        '
+        Me.GroupBox2.Location = New System.Drawing.Point(6, 372)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(572, 380)
+        Me.GroupBox2.Text = "Ayuda"
+        '
         'tip_cone
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -358,6 +366,7 @@ Partial Class tip_cone
         Me.Controls.Add(Me.Label13)
         Me.Controls.Add(Me.Label16)
         Me.Controls.Add(Me.Label15)
+        Me.Controls.Add(Me.GroupBox2)
         Me.Name = "tip_cone"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "     Tipo de conexión"
@@ -370,6 +379,7 @@ Partial Class tip_cone
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents serv As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label

@@ -105,6 +105,14 @@ Public Class BaseDatosTests
                    Esperar(7000)
                    Assert.False(Forms.DAT.Visible)
                    Assert.True(Forms.Form1.Visible)
+
+                   ' Cada paso anota su version: si el siguiente falla (1.29: LINEAS_PEDIDO ya existe), se sigue desde el.
+                   Ejecutar(ServidorPropio, "ALTER TABLE velnenix_SISFI_NET.ARTICULOS" & Sufijo() & " DROP COLUMN DESCRIPCION_EXTENDIDA")
+                   Ejecutar(ServidorPropio, "UPDATE velnenix_SISFI_NET.CONFIGURACION" & Sufijo() & " SET VALOR = '1.28' WHERE ID = 4")
+                   Reiniciar()
+                   Assert.Equal("1.29", Fila(4))
+                   Ejecutar(ServidorPropio, "UPDATE velnenix_SISFI_NET.CONFIGURACION" & Sufijo() & " SET VALOR = '1.33' WHERE ID = 4")
+                   Reiniciar()
                End Sub)
     End Sub
 
@@ -185,6 +193,27 @@ Public Class BaseDatosTests
                        Ejecutar(ServidorPropio, "UPDATE velnenix_SISFI_NET.CONFIGURACION" & Sufijo() & " SET VALOR = '' WHERE ID = 6")
                        Reiniciar()
                    End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CrearBDSinConexionSeParaYConLaBaseYaHechaAnadeOtraReferencia()
+        Ui.Run(Sub()
+                   Ejecutar(ServidorPropio, "CREATE DATABASE IF NOT EXISTS velnenix_SISFI_NET")
+                   CarpetaConServidorPropio()
+                   Arrancar()
+                   Forms.CrearBD.PassS1.Text = "clave"
+                   Forms.CrearBD.PassS2.Text = "clave"
+                   Ajustes.tp_p_password = "mala"
+                   Limpiar()
+                   Pulsar(Forms.CrearBD.Button1)
+                   Assert.Equal(1, Mensajes.Count)
+                   Assert.Equal("", Ajustes.server)
+
+                   Ajustes.tp_p_password = "sisfi"
+                   Pulsar(Forms.CrearBD.Button1)
+                   Assert.Equal("Proceso Finalizado, es preciso reiniciar el programa", Ultimo())
+                   Assert.Equal(0, Consultar(ServidorPropio, "SELECT * FROM velnenix_SISFI_NET.USUARIOS" & Sufijo()).Rows.Count)
                End Sub)
     End Sub
 

@@ -95,10 +95,16 @@ Public Class CatalogoTests
                    Dim mini2 = File.ReadAllBytes(art.nom2.Text)
                    Pulsar(art.guarsec)
                    Assert.Equal("Archivo guardado", Ultimo())
-                   ' Modificar otro articulo despues no le sube la foto anterior.
+                   ' Modificar otro articulo despues no le sube la foto anterior, ni la escogida sin guardar.
+                   art.OpenFileDialog1.FileName = Foto("verde", System.Drawing.Color.Green)
+                   Pulsar(art.Button3)
                    PulsarFila(art.DataGrid3, id2)
                    art.nestablecimienton.Text = "Gorra roja"
                    Pulsar(art.guarsec)
+                   ' Un FILENAME NULL no deja la foto del articulo anterior.
+                   Ejecutar(ServidorPropio, "UPDATE " & tabla & " SET FILENAME = NULL WHERE ID = @p0", id1)
+                   PulsarFila(art.DataGrid3, id1)
+                   Assert.Equal(200, art.PictureBox2.Image.Width)
                    art.Hide()
 
                    filas = Consultar(ServidorPropio, "SELECT * FROM " & tabla & " WHERE ID IN (@p0, @p1) ORDER BY ID", id1, id2)
