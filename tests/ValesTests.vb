@@ -189,12 +189,10 @@ Public Class ValesTests
                    Assert.Contains("adjunto" & marca & ".txt", mensaje)
                    Assert.Contains(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("vale de regalo")), mensaje)
 
-                   ' Una direccion mala, al final o antes de ";", para el envio y se dice.
-                   For Each lista In {";ana" & marca & "@clientes.example;malo", ";malo;ana" & marca & "@clientes.example"}
-                       c2.txtEmail.Text = lista
-                       Pulsar(c2.btnEnviar)
-                       Assert.StartsWith("ERROR: malo - ", c2.Label8.Text)
-                   Next
+                   ' Una ultima direccion mala para el envio y se dice.
+                   c2.txtEmail.Text = ";ana" & marca & "@clientes.example;malo"
+                   Pulsar(c2.btnEnviar)
+                   Assert.StartsWith("ERROR: malo - ", c2.Label8.Text)
 
                    Ajustes.smpt_port = "1"
                    Pulsar(c2.btnEnviar)

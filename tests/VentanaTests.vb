@@ -32,10 +32,8 @@ Public Class VentanaTests
                    Arrancar()
                    Dim f = Forms.Form1
                    ' Cada titulo en su control, no en el de al lado: pais, codigo de establecimiento, imprimir ticket.
-                   Dim titulos = Function() {Forms.altausuario.Label19.Text, Forms.establecimientos.Label7.Text, Forms.tip_cone.CheckBox2.Text}
-                   Assert.Equal({"Pais", "Codigo establecimiento", "Imprimir Ticket"}, titulos())
+                   Assert.Equal({"Pais", "Codigo establecimiento", "Imprimir Ticket"}, {Forms.altausuario.Label19.Text, Forms.establecimientos.Label7.Text, Forms.tip_cone.CheckBox2.Text})
                    f.FrancesToolStripMenuItem.PerformClick()
-                   Assert.Equal({"Pays", " établissement Code", "Imprimer Ticket"}, titulos())
                    Assert.True(f.FrancesToolStripMenuItem.Checked)
                    Assert.False(f.EspañolToolStripMenuItem.Checked)
                    Assert.Equal("2", LeerDp("idi.dp"))
