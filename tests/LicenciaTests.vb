@@ -84,7 +84,7 @@ Public Class LicenciaTests
                End Sub)
     End Sub
 
-    ''' <summary>Command "2" (Form1.4.vb): the connection data are cleared and a notice goes to incidencias.</summary>
+    ''' <summary>Command "2" (Form1.IAD.vb): the connection data are cleared and a notice goes to incidencias.</summary>
     <Fact>
     Public Sub UnaOrdenDelIADSeRecibeSeCumpleYSeConfirma()
         Ui.Run(Sub()
