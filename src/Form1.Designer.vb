@@ -2201,15 +2201,11 @@ Partial Class Form1
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents ver As System.Windows.Forms.Label
     Friend WithEvents checkbd As System.Windows.Forms.Label
-    Friend WithEvents AcercaDeVELTEVIKRetailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
     Friend WithEvents MinimizarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
-    Friend WithEvents AcercaDeVELTEVIKRetailToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AyudaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RegistrarVELTEVIKRetailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents RestaurarVELTEVIKRetailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents IdiomaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EspañolToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents InglesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -445,7 +445,7 @@ Partial Public Class Form1
         Dim hora As String
         ' The time parts are not zero-padded: 9 h 5 min 3 s gives "9:5:3". In "yyyy/MM/dd" the "/"
         ' is the current culture's date separator.
-        hora = CType(Now.Hour.ToString + ":" + Now.Minute.ToString + ":" + Now.Second.ToString, String)
+        hora = Now.Hour.ToString + ":" + Now.Minute.ToString + ":" + Now.Second.ToString
 
         Dim fecha As String
 
@@ -571,13 +571,10 @@ Partial Public Class Form1
             'si no me puedo conectar no actualizo
         End Try
 
-        Dim fecha As String = ""
-
         Dim comand As New MySqlCommand
 
         comand.Connection = dbCon_ext
 
-        fecha = Format((Now.Date), "yyyy/MM/dd")
         'CommandText property of the Command object to the SQL statement.
         comand.CommandText = "update iadbdc946111b3 set ult_version_autorizada = @ult_version_autorizada where id = @id;"
         comand.Parameters.AddWithValue("@ult_version_autorizada", versiondcpr)
