@@ -287,7 +287,7 @@ Partial Public Class Form1
     ''' DataGrid3, el ID en la primera columna; la imagen no se lista.
     ''' </summary>
     Public Sub showgridart()
-        Dim cmd As New MySqlCommand("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS, DESCRIPCION_EXTENDIDA FROM " & tabla("ARTICULOS") & " WHERE CATEGORIA = @categoria")
+        Dim cmd As New MySqlCommand("SELECT ID, REFERENCIA, DESCRIPCION, COSTE_PUNTOS, DESCRIPCION_EXTENDIDA FROM " & TablaServidor("ARTICULOS") & " WHERE CATEGORIA = @categoria")
         cmd.Parameters.AddWithValue("@categoria", CStr(art_catalogo.nempresa.SelectedIndex))
         llenar_rejilla(art_catalogo.DataGrid3, cmd)
     End Sub
@@ -304,7 +304,7 @@ Partial Public Class Form1
         If Not DBCon Is Nothing Then DBCon.Close()
         DBCon.Open()
         Dim DBCommand As New MySqlCommand
-        DBCommand.CommandText = "insert into " & tabla("ARTICULOS") & " (ID, DESCRIPCION_EXTENDIDA, FILENAME, DESCRIPCION, CATEGORIA, REFERENCIA, COSTE_PUNTOS) values (@id, @desc_ext, @filename, @descripcion, @categoria, @referencia, @coste)"
+        DBCommand.CommandText = "insert into " & TablaServidor("ARTICULOS") & " (ID, DESCRIPCION_EXTENDIDA, FILENAME, DESCRIPCION, CATEGORIA, REFERENCIA, COSTE_PUNTOS) values (@id, @desc_ext, @filename, @descripcion, @categoria, @referencia, @coste)"
         DBCommand.Parameters.AddWithValue("@id", id)
         DBCommand.Parameters.AddWithValue("@desc_ext", art_catalogo.desc_Ext.Text)
         DBCommand.Parameters.AddWithValue("@filename", id & ".JPG")
@@ -316,7 +316,7 @@ Partial Public Class Form1
         DBCommand.ExecuteNonQuery()
         If art_catalogo.nom2.Text <> "---" Then
             imagenByte = imagen_Bytes(art_catalogo.nom2.Text)
-            If UpdateBD("UPDATE " & tabla("articulos") & " SET imagen = ?archivo WHERE id=" & CInt(id), imagenByte) = "1" Then
+            If UpdateBD("UPDATE " & TablaServidor("articulos") & " SET imagen = ?archivo WHERE id=" & CInt(id), imagenByte) = "1" Then
                 MsgBox("Archivo guardado")
             Else
                 MsgBox("Archivo no se guardó")

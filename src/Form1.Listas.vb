@@ -64,10 +64,6 @@ Partial Public Class Form1
         establecimientos.ShowDialog()
     End Sub
 
-    Private Function tabla(ByVal nombre As String) As String
-        Return "`" & (nombre & Me.server.Text).Replace("`", "``") & "`"
-    End Function
-
     Private Sub llenarEMPRESAS()
         establecimientos.nempresa.Items.Clear()
         establecimientos.nempresan.Items.Clear()
@@ -86,7 +82,7 @@ Partial Public Class Form1
         Dim DBCommand As New MySqlCommand
         Dim dbreader As IDataReader
         DBCommand.Connection = DBCon
-        DBCommand.CommandText = "SELECT * FROM " & tabla("EMPRESAS")
+        DBCommand.CommandText = "SELECT * FROM " & TablaServidor("EMPRESAS")
         DBCommand.CommandType = CommandType.Text
         Try
             dbreader = DBCommand.ExecuteReader()
@@ -117,7 +113,7 @@ Partial Public Class Form1
             If Not DBCon Is Nothing Then DBCon.Close()
             DBCon.Open()
             DBCommand.Connection = DBCon
-            DBCommand.CommandText = "SELECT * FROM " & tabla("EMPRESAS") & " where id = ?id;"
+            DBCommand.CommandText = "SELECT * FROM " & TablaServidor("EMPRESAS") & " where id = ?id;"
             DBCommand.Parameters.AddWithValue("?id", id)
             DBCommand.CommandType = CommandType.Text
             Try
@@ -147,7 +143,7 @@ Partial Public Class Form1
             If Not DBCon Is Nothing Then DBCon.Close()
             DBCon.Open()
             DBCommand.Connection = DBCon
-            DBCommand.CommandText = "SELECT * FROM " & tabla("ESTABLECIMIENTOS") & " where id = ?id;"
+            DBCommand.CommandText = "SELECT * FROM " & TablaServidor("ESTABLECIMIENTOS") & " where id = ?id;"
             DBCommand.Parameters.AddWithValue("?id", id)
             DBCommand.CommandType = CommandType.Text
             Try
@@ -177,7 +173,7 @@ Partial Public Class Form1
             If Not DBCon Is Nothing Then DBCon.Close()
             DBCon.Open()
             DBCommand.Connection = DBCon
-            DBCommand.CommandText = "SELECT * FROM " & tabla("USUARIOS") & " where id = ?id;"
+            DBCommand.CommandText = "SELECT * FROM " & TablaServidor("USUARIOS") & " where id = ?id;"
             DBCommand.Parameters.AddWithValue("?id", id)
             DBCommand.CommandType = CommandType.Text
             Try
@@ -207,7 +203,7 @@ Partial Public Class Form1
         Dim DBCommand As New MySqlCommand
         Dim dbreader As IDataReader
         DBCommand.Connection = DBCon
-        DBCommand.CommandText = "SELECT * FROM " & tabla("CATEGORIAS")
+        DBCommand.CommandText = "SELECT * FROM " & TablaServidor("CATEGORIAS")
         DBCommand.CommandType = CommandType.Text
         Try
             dbreader = DBCommand.ExecuteReader()
@@ -232,7 +228,7 @@ Partial Public Class Form1
         Dim DBCommand As New MySqlCommand
         Dim dbreader As IDataReader
         DBCommand.Connection = DBCon
-        DBCommand.CommandText = "SELECT * FROM " & tabla("D_TAR")
+        DBCommand.CommandText = "SELECT * FROM " & TablaServidor("D_TAR")
         DBCommand.CommandType = CommandType.Text
         Try
             dbreader = DBCommand.ExecuteReader()
@@ -256,7 +252,7 @@ Partial Public Class Form1
         If Not DBCon Is Nothing Then DBCon.Close()
         DBCon.Open()
         DBCommand.Connection = DBCon
-        DBCommand.CommandText = "SELECT * FROM " & tabla("CATEGORIAS")
+        DBCommand.CommandText = "SELECT * FROM " & TablaServidor("CATEGORIAS")
         DBCommand.CommandType = CommandType.Text
         Try
             dbreader = DBCommand.ExecuteReader()
@@ -277,7 +273,7 @@ Partial Public Class Form1
         Dim DBCommand As New MySqlCommand
         Dim dbreader As IDataReader
         DBCommand.Connection = DBCon
-        DBCommand.CommandText = "SELECT * FROM " & tabla("EMPRESAS") & " WHERE ID" & "= '" & select_establecimiento.nempresa.SelectedIndex & "';"
+        DBCommand.CommandText = "SELECT * FROM " & TablaServidor("EMPRESAS") & " WHERE ID" & "= '" & select_establecimiento.nempresa.SelectedIndex & "';"
         DBCommand.CommandType = CommandType.Text
         Try
             dbreader = DBCommand.ExecuteReader()
@@ -296,7 +292,7 @@ Partial Public Class Form1
         If Not DBCon Is Nothing Then DBCon.Close()
         DBCon.Open()
         Dim DBCommand As New MySqlCommand
-        DBCommand.CommandText = "update " & tabla("ESTABLECIMIENTOS") & "  set NOMBRE= ?nombre, N_EMPRESA= '" & establecimientos.nempresan.SelectedIndex & "', POBLACION= ?poblacion, IMPORTE_PARA_1_PUNTO= ?importe Where ID = ?id"
+        DBCommand.CommandText = "update " & TablaServidor("ESTABLECIMIENTOS") & "  set NOMBRE= ?nombre, N_EMPRESA= '" & establecimientos.nempresan.SelectedIndex & "', POBLACION= ?poblacion, IMPORTE_PARA_1_PUNTO= ?importe Where ID = ?id"
         DBCommand.Parameters.AddWithValue("?nombre", establecimientos.nestablecimienton.Text)
         DBCommand.Parameters.AddWithValue("?poblacion", establecimientos.poblacion_Establecimienton.Text)
         DBCommand.Parameters.AddWithValue("?importe", establecimientos.euro_punton.Text)
@@ -311,7 +307,7 @@ Partial Public Class Form1
         If Not DBCon Is Nothing Then DBCon.Close()
         DBCon.Open()
         Dim DBCommand As New MySqlCommand
-        DBCommand.CommandText = "update " & tabla("ARTICULOS") & "  set DESCRIPCION_EXTENDIDA = ?desc_ext, FILENAME= ?filename, DESCRIPCION= ?descripcion, CATEGORIA= '" & art_catalogo.nempresan.SelectedIndex & "', REFERENCIA= ?referencia, COSTE_PUNTOS= ?coste Where ID = ?id"
+        DBCommand.CommandText = "update " & TablaServidor("ARTICULOS") & "  set DESCRIPCION_EXTENDIDA = ?desc_ext, FILENAME= ?filename, DESCRIPCION= ?descripcion, CATEGORIA= '" & art_catalogo.nempresan.SelectedIndex & "', REFERENCIA= ?referencia, COSTE_PUNTOS= ?coste Where ID = ?id"
         DBCommand.Parameters.AddWithValue("?desc_ext", art_catalogo.desc_Extn.Text)
         DBCommand.Parameters.AddWithValue("?filename", art_catalogo.codseccionn.Text & ".JPG")
         DBCommand.Parameters.AddWithValue("?descripcion", art_catalogo.nestablecimienton.Text)
@@ -339,7 +335,7 @@ Partial Public Class Form1
                     Exit Sub
                 End If
                 imagenByte = imagen_Bytes(ruta)
-                resultado = Me.UpdateBD("UPDATE " & tabla("articulos") & " SET imagen = ?archivo WHERE id='" & ID & "'", imagenByte)
+                resultado = Me.UpdateBD("UPDATE " & TablaServidor("articulos") & " SET imagen = ?archivo WHERE id='" & ID & "'", imagenByte)
                 If resultado = "1" Then
                     MsgBox("Archivo guardado")
                 Else
