@@ -87,7 +87,7 @@ Public Class CrearBD
 
         Catch myerror As MySqlException
 
-            MsgBox(myerror.Message.ToString)
+            MsgBox(myerror.Message)
 
             OKDB = False
 

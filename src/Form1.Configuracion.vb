@@ -166,7 +166,7 @@ Partial Public Class Form1
 
         select_establecimiento.ShowDialog()
     End Sub
-    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
+    Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
 
         PictureBox2.Image = ImageList1.Images(img)
         intro_puntos.PictureBox2.Image = ImageList1.Images(img)
@@ -381,7 +381,7 @@ Partial Public Class Form1
     Sub busqu_pais_alta_Clie(ByVal id As String)
         Dim cmd As New MySqlCommand
         Dim reader As IDataReader
-        Dim defamto As String = ""
+        Dim nombre_pais As String = ""
         If DBCon IsNot Nothing Then
 
             DBCon.Close()
@@ -398,13 +398,13 @@ Partial Public Class Form1
         reader = cmd.ExecuteReader
 
         While reader.Read
-            defamto = reader.Item("descripcion")
+            nombre_pais = reader.Item("descripcion")
 
         End While
 
         DBCon.Close()
         With altausuario
-            If defamto = "" Then
+            If nombre_pais = "" Then
                 MsgBox("Codigo de Pais desconocido")
                 .cod_pais.Text = "0000"
                 .pais.Text = "Seleccione Pais"
@@ -418,13 +418,13 @@ Partial Public Class Form1
                 .cod_prov.Enabled = True
                 .BUS_PRO.Enabled = True
                 .prov.Enabled = True
-                .pais.Text = defamto
+                .pais.Text = nombre_pais
                 llenar_provincias_alta_clie(id)
             End If
 
         End With
     End Sub
-    Sub llenar_provincias_alta_clie(ByVal defam As String)
+    Sub llenar_provincias_alta_clie(ByVal cod_pais As String)
 
         With altausuario
             .prov.Items.Clear()
@@ -442,7 +442,7 @@ Partial Public Class Form1
         cmd.Connection = DBCon
 
         cmd.CommandText = "SELECT * FROM " + TablaServidor("provincias") + " where cod_pais =@cod_pais;"
-        cmd.Parameters.AddWithValue("@cod_pais", defam)
+        cmd.Parameters.AddWithValue("@cod_pais", cod_pais)
 
         cmd.CommandType = CommandType.Text
         cmd.Connection = DBCon
@@ -500,7 +500,7 @@ Partial Public Class Form1
         DBCon.Open()
         cmd.Connection = DBCon
 
-        cmd.CommandText = "SELECT * FROM " + TablaServidor("cola_impresion") + ""
+        cmd.CommandText = "SELECT * FROM " + TablaServidor("cola_impresion")
 
 
 
@@ -580,7 +580,7 @@ Partial Public Class Form1
         correo.ShowDialog()
     End Sub
 
-    Private Sub Timer4_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
+    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         If iad.Visible Then
             iad.Visible = False
         Else

@@ -242,7 +242,6 @@ Partial Public Class Form1
         End With
 
         'Encontrar usurio con dni
-        'Encontrar usurio con dni
         With DNI_desco
             .Text = "DNI desconocido"
             .Label1.Text = "El DNI que introdujo es desconocido"

@@ -649,8 +649,8 @@ Partial Public Class Form1
         My.Settings.Idioma = CStr(idioma)
 
         Dim ENC As New encriptador
-        Dim DOCE As System.IO.FileStream
-        Dim SAMO As System.IO.StreamWriter
+        Dim fs As System.IO.FileStream
+        Dim sw As System.IO.StreamWriter
         Dim texto As String
         Dim archi As String
 
@@ -671,12 +671,12 @@ Partial Public Class Form1
             End Try
         End If
         texto = ENC.EncriptarCadena(My.Settings.Idioma)
-        DOCE = System.IO.File.Open(archi, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
-        SAMO = New System.IO.StreamWriter(DOCE)
-        SAMO.Write(texto)
+        fs = System.IO.File.Open(archi, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+        sw = New System.IO.StreamWriter(fs)
+        sw.Write(texto)
         ' Closing the StreamWriter flushes the text and also closes the underlying FileStream
-        ' DOCE.
-        SAMO.Close()
+        ' fs.
+        sw.Close()
 
         ' Saves the settings after the file is written, so both stores hold the same value before
         ' idioma0 runs.

@@ -50,8 +50,7 @@ Partial Public Class dise_tarj
 
 #End Region
 
-    Public tomate As String
-#Region " control2 "
+#Region " hacer redimensionar controles "
     ''' <summary>
     ''' These declarations bind to the ANSI entry points of user32 and take handles and results as
     ''' 32-bit Integer. A Control.Handle is an IntPtr, so it has to be converted before it is
