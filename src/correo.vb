@@ -125,9 +125,8 @@ Public Class correo
             mensaje.Priority = MailPriority.Normal
             For i As Integer = 0 To lvArchivos.Items.Count - 1 Step 1
 
-                Dim res As String = lvArchivos.Items(i).Text
                 ' Each file is opened here, so one missing path stops the whole send.
-                mensaje.Attachments.Add(New System.Net.Mail.Attachment(res))
+                mensaje.Attachments.Add(New System.Net.Mail.Attachment(lvArchivos.Items(i).Text))
 
             Next
 
@@ -252,15 +251,15 @@ Public Class correo
         If e.RowIndex < 0 Then
 
         Else
-            Dim crear_sublinea As Object = DataGrid1.Rows(e.RowIndex).Cells(1).Value
+            Dim direccion_correo As Object = DataGrid1.Rows(e.RowIndex).Cells(1).Value
             ' Column 1 holds the address. Selecting a cell appends ";address", and deselecting it
             ' removes every whole occurrence, not the start of a longer address.
             If DataGrid1.Rows(e.RowIndex).Cells(1).Selected Then
 
-                correos.Text = correos.Text & ";" & crear_sublinea
+                correos.Text = correos.Text & ";" & direccion_correo
 
             Else
-                correos.Text = System.Text.RegularExpressions.Regex.Replace(correos.Text, System.Text.RegularExpressions.Regex.Escape(";" & crear_sublinea) & "(?=;|$)", "")
+                correos.Text = System.Text.RegularExpressions.Regex.Replace(correos.Text, System.Text.RegularExpressions.Regex.Escape(";" & direccion_correo) & "(?=;|$)", "")
             End If
         End If
     End Sub
@@ -365,9 +364,9 @@ Public Class correo
         ' shorter value would leave old bytes from the previous value at its end.
         Dim codificado As String = encript.EncriptarCadena(CStr(My.Settings.imprimir_ticket))
         Dim fichero As IO.FileStream = IO.File.Open(dire_fich, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
-        Dim cuentaAclientes As New IO.StreamWriter(fichero)
-        cuentaAclientes.Write(codificado)
-        cuentaAclientes.Close()
+        Dim sw As New IO.StreamWriter(fichero)
+        sw.Write(codificado)
+        sw.Close()
     End Sub
 
     Private Sub Label8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label8.Click

@@ -87,7 +87,7 @@ Public Class list_vales
     Private Sub lP_ActualizaGrid()
     End Sub
 
-    Private Sub listfich_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub list_vales_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
     End Sub

@@ -147,7 +147,7 @@ Public Class listfich
     Private Sub id_empre_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles id_empre.Validated
         ' A blank id means no filter, so the label is reset to "Todas" with no lookup. This runs
         ' only after focus leaves the box and validation succeeds.
-        If ((id_empre.Text = "")) Then
+        If id_empre.Text = "" Then
             empresa.Text = "Todas"
         Else
             ' The form and target label are handed over, and the company name is written back into
@@ -163,7 +163,7 @@ Public Class listfich
     End Sub
 
     Private Sub id_esta_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles id_esta.Validated
-        If ((id_esta.Text = "")) Then
+        If id_esta.Text = "" Then
             establecimiento.Text = "Todos"
         Else
             Form1.buscar_por_id_establecimiento(id_esta.Text, Me, establecimiento)
