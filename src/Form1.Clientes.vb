@@ -72,28 +72,20 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Wraps a table name in MySQL backticks and doubles any backtick inside it, so the suffix from
-    ''' server.Text stays part of one identifier. For example, a`b becomes `a``b`.
-    ''' </summary>
-    Private Function TablaNombre(ByVal nombre As String) As String
-        Return "`" & nombre.Replace("`", "``") & "`"
-    End Function
-
-    ''' <summary>
     ''' Rebuilds the cumple_dias table for this server suffix. It holds the active members whose
     ''' next birthday falls between today and today plus dias. An empty dias leaves the table
     ''' truncated and the grid is not refreshed. A non-numeric dias throws at AddDays.
     ''' </summary>
     Public Sub cargar_datos_cumples(ByVal dias As String)
-        Dim meses As String
+        Dim anos As String
 
         Dim fecha_nacimiento3 As DateTime
         Dim fecha_nacimiento As DateTime
         Dim fecha3 As String
         Dim fecha_hoy As DateTime
-        Dim fecha_hoy2 As DateTime
-        Dim fecha_hoy1 As String
-        Dim antes_de_este_año As DateTime
+        Dim fecha_fin_dia As DateTime
+        Dim fecha_fin_texto As String
+        Dim fecha_fin As DateTime
         Dim ncod As String
         Dim nnom As String
         Dim cognom As String
@@ -122,7 +114,7 @@ Partial Public Class Form1
         End Try
 
 
-        Query = "Truncate Table " & TablaNombre("cumple_dias" & server.Text) & ";"
+        Query = "Truncate Table " & TablaServidor("cumple_dias") & ";"
         CMD = New MySqlCommand()
         CMD.CommandText = Query
         CMD.CommandType = CommandType.Text
@@ -145,10 +137,10 @@ Partial Public Class Form1
         ' today still passes the lower bound.
         fecha_inicio = Now.Year.ToString + "/" + Now.Month.ToString + "/" + Now.Day.ToString
 
-        antes_de_este_año = fecha_hoy.AddDays(dias)
+        fecha_fin = fecha_hoy.AddDays(dias)
 
-        fecha_hoy1 = Format(antes_de_este_año, "yyyy-MM-dd")
-        fecha_hoy2 = fecha_hoy1
+        fecha_fin_texto = Format(fecha_fin, "yyyy-MM-dd")
+        fecha_fin_dia = fecha_fin_texto
 
         ' Unlike DBCon, dbcon4 gets no retry. If it is Nothing, Open throws.
         If Not dbcon4 Is Nothing Then
@@ -160,39 +152,39 @@ Partial Public Class Form1
         ' it.
         dbcon4.Open()
 
-        Dim exc_commmand_5 As MySqlCommand = New MySqlCommand
-        exc_commmand_5.Connection = dbcon4
-        exc_commmand_5.CommandText = "SELECT * FROM " & TablaNombre("usuarios" & server.Text) & " where activo = '1';"
-        exc_commmand_5.CommandType = CommandType.Text
-        Dim exc_consult_5 As IDataReader = exc_commmand_5.ExecuteReader
+        Dim CMD_usuarios As MySqlCommand = New MySqlCommand
+        CMD_usuarios.Connection = dbcon4
+        CMD_usuarios.CommandText = "SELECT * FROM " & TablaServidor("usuarios") & " where activo = '1';"
+        CMD_usuarios.CommandType = CommandType.Text
+        Dim Consult_usuarios As IDataReader = CMD_usuarios.ExecuteReader
 
 
-        While exc_consult_5.Read
-            ncod = exc_consult_5("id")
-            nnom = exc_consult_5("nombre")
-            cognom = exc_consult_5("apellidos")
-            email = exc_consult_5("email")
-            telefono = exc_consult_5("telefono")
+        While Consult_usuarios.Read
+            ncod = Consult_usuarios("id")
+            nnom = Consult_usuarios("nombre")
+            cognom = Consult_usuarios("apellidos")
+            email = Consult_usuarios("email")
+            telefono = Consult_usuarios("telefono")
 
             Try
                 ' Expects anacimiento as dd/MM/yyyy. For example, 25/12/1980 gives fecha3
                 ' 1980/12/25 and ano_actual <current year>/12/25.
-                fecha3 = Mid(exc_consult_5("anacimiento"), 7, 4) + "/" + Mid(exc_consult_5("anacimiento"), 4, 2) + "/" + Mid(exc_consult_5("anacimiento"), 1, 2)
-                ano_actual = Now.Year.ToString + "/" + Mid(exc_consult_5("anacimiento"), 4, 2) + "/" + Mid(exc_consult_5("anacimiento"), 1, 2)
+                fecha3 = Mid(Consult_usuarios("anacimiento"), 7, 4) + "/" + Mid(Consult_usuarios("anacimiento"), 4, 2) + "/" + Mid(Consult_usuarios("anacimiento"), 1, 2)
+                ano_actual = Now.Year.ToString + "/" + Mid(Consult_usuarios("anacimiento"), 4, 2) + "/" + Mid(Consult_usuarios("anacimiento"), 1, 2)
                 ' Text is converted to Date here. An unparsable value, or 29 February in a
                 ' non-leap year, throws and the row is skipped by the empty Catch.
                 fecha_nacimiento3 = ano_actual
                 ' This year's birthday already past: the next one is next year's.
                 If fecha_nacimiento3 < fecha_inicio Then fecha_nacimiento3 = fecha_nacimiento3.AddYears(1)
 
-                If fecha_nacimiento3 >= fecha_inicio And fecha_nacimiento3 <= fecha_hoy2 Then
+                If fecha_nacimiento3 >= fecha_inicio And fecha_nacimiento3 <= fecha_fin_dia Then
 
                     fecha_nacimiento = fecha3
 
                     ' Whole years from the birth date to the next birthday, which is the age
                     ' being reached. A birth year of 1980 counted in 2025 gives 45.
-                    meses = DateDiff(DateInterval.Year, fecha_nacimiento, fecha_nacimiento3)
-                    añadir_cumple(ncod, nnom & " " & cognom, email, telefono, fecha3, meses)
+                    anos = DateDiff(DateInterval.Year, fecha_nacimiento, fecha_nacimiento3)
+                    añadir_cumple(ncod, nnom & " " & cognom, email, telefono, fecha3, anos)
                 End If
             Catch ex As Exception
 
@@ -204,7 +196,7 @@ Partial Public Class Form1
             telefono = ""
             fecha3 = ""
             ano_actual = ""
-            meses = ""
+            anos = ""
 
         End While
         dbcon4.Close()
@@ -223,10 +215,6 @@ Partial Public Class Form1
 
         Dim xcad As String
 
-        Dim altas As String
-
-        altas = "cumple_dias" & server.Text & ""
-
         Dim CMD As MySqlCommand
 
         If Not DBCon Is Nothing Then
@@ -240,7 +228,7 @@ Partial Public Class Form1
             DBCon.Open()
         End Try
         Try
-            xcad = "INSERT INTO " & "velnenix_SISFI_NET" & "." & TablaNombre(altas) & "(Cod_cli,cliente,email,telefono,fecha_nacimiento,anos_cumple) values(@ncod,@nombre,@email,@telefono,@f_nacimiento,@anos)"
+            xcad = "INSERT INTO " & "velnenix_SISFI_NET" & "." & TablaServidor("cumple_dias") & "(Cod_cli,cliente,email,telefono,fecha_nacimiento,anos_cumple) values(@ncod,@nombre,@email,@telefono,@f_nacimiento,@anos)"
             CMD = New MySqlCommand()
             CMD.CommandText = xcad
             CMD.Parameters.AddWithValue("@ncod", ncod)
@@ -282,7 +270,7 @@ Partial Public Class Form1
 
         Try
             DBCMD.Connection = DBCon
-            DBCMD.CommandText = "SELECT * FROM " & TablaNombre("cumple_dias" & server.Text) & ";"
+            DBCMD.CommandText = "SELECT * FROM " & TablaServidor("cumple_dias") & ";"
             DBCMD.CommandType = CommandType.Text
             DBCMD.Connection = DBCon
             DBDA = New MySqlDataAdapter(DBCMD)
@@ -321,7 +309,7 @@ Partial Public Class Form1
 
             DBCon.Open()
             CMD.Connection = DBCon
-            CMD.CommandText = "SELECT * FROM " & TablaNombre("USUARIOS" & server.Text) & " where (NOMBRE like @que) or (APELLIDOS like @que) or (SOCIO like @que);"
+            CMD.CommandText = "SELECT * FROM " & TablaServidor("USUARIOS") & " where (NOMBRE like @que) or (APELLIDOS like @que) or (SOCIO like @que);"
             CMD.Parameters.AddWithValue("@que", que & "%")
             CMD.CommandType = CommandType.Text
             CMD.Connection = DBCon
@@ -363,7 +351,7 @@ Partial Public Class Form1
 
             CMD = New MySqlCommand()
             CMD.Connection = DBCon
-            CMD.CommandText = "SELECT * FROM " & TablaNombre("EMPRESAS" & server.Text) & " WHERE ID= @id;"
+            CMD.CommandText = "SELECT * FROM " & TablaServidor("EMPRESAS") & " WHERE ID= @id;"
             CMD.Parameters.AddWithValue("@id", id_EMPRESA.Text)
 
             CMD.CommandType = CommandType.Text
@@ -398,7 +386,7 @@ Partial Public Class Form1
 
             CMD = New MySqlCommand()
             CMD.Connection = DBCon
-            CMD.CommandText = "SELECT * FROM " & TablaNombre("ESTABLECIMIENTOS" & server.Text) & " WHERE ID= @id;"
+            CMD.CommandText = "SELECT * FROM " & TablaServidor("ESTABLECIMIENTOS") & " WHERE ID= @id;"
             CMD.Parameters.AddWithValue("@id", ID_ESTABLECIMIENTO.Text)
 
             CMD.CommandType = CommandType.Text
@@ -591,8 +579,5 @@ Partial Public Class Form1
         en_ello = False
 
     End Sub
-
-
-    'RFID CODE
 
 End Class

@@ -10,8 +10,6 @@ Imports System.Web
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'Common Smartcard variables
-
     Function UserIdentifytarjeta(ByVal sUserFIR As String) As String
         Dim id_guar As String = ""
         textcompro.Text = "----"
@@ -274,7 +272,7 @@ Partial Public Class Form1
 
         Dim myerror As String = "Unknown Error"
 
-        If rc = 0 Then
+        If rc = SCARD_S_SUCCESS Then
             myerror = "No Error"
         ElseIf rc = SCARD_E_CANCELLED Then
             myerror = "The action was cancelled by an SCardCancel request"
@@ -587,8 +585,7 @@ Partial Public Class Form1
                 End If
             End If
         Next pchReader
-        Dim nombre1 As String = "OMNIKEY CardMan 5x21 0"
-        ReaderList.Items.Add(nombre1)
+        ReaderList.Items.Add("OMNIKEY CardMan 5x21 0")
         'Select the first one to start with, user can change later using our listbox
         '----------------------------------------------------------
         For rc = 0 To (Me.ReaderList.Items.Count - 1)

@@ -288,9 +288,9 @@ Partial Public Class Form1
         Dim a As Object = datgr.ColumnCount
         Dim clave As String
         Dim clave1 As String
-        Dim strEdificio As Object
+        Dim strLinea As Object
         Dim WFila As Object
-        Dim Wcolores As Object
+        Dim WColumna As Object
         Dim celda As String
 
         ' The current time becomes the file name. "/" and ":" are not allowed in Windows file
@@ -321,27 +321,27 @@ Partial Public Class Form1
         objStream = File.OpenWrite(clave1)
         objWriter = New StreamWriter(objStream, System.Text.Encoding.UTF8)
 
-        For Wcolores = 0 To a - 1
-            strEdificio = strEdificio & datgr.Columns.Item(Wcolores).Name & ";"
+        For WColumna = 0 To a - 1
+            strLinea = strLinea & datgr.Columns.Item(WColumna).Name & ";"
         Next
         ' Drops the trailing ";" so the header has one field per column.
-        strEdificio = Mid(strEdificio, 1, strEdificio.ToString.Length - 1)
-        objWriter.WriteLine(strEdificio)
-        strEdificio = Nothing
+        strLinea = Mid(strLinea, 1, strLinea.ToString.Length - 1)
+        objWriter.WriteLine(strLinea)
+        strLinea = Nothing
 
 
         For WFila = 0 To i - 1
 
-            For Wcolores = 0 To a - 1
+            For WColumna = 0 To a - 1
                 ' A value holding ";" or a quote goes between quotes, its quotes doubled.
-                celda = datgr.Item(Wcolores, WFila).Value & ""
+                celda = datgr.Item(WColumna, WFila).Value & ""
                 If celda.Contains(";") Or celda.Contains("""") Then celda = """" & Replace(celda, """", """""") & """"
-                strEdificio = strEdificio & celda & ";"
+                strLinea = strLinea & celda & ";"
             Next
             ' Drops the trailing ";" from each data row.
-            strEdificio = Mid(strEdificio, 1, strEdificio.ToString.Length - 1)
-            objWriter.WriteLine(strEdificio)
-            strEdificio = Nothing
+            strLinea = Mid(strLinea, 1, strLinea.ToString.Length - 1)
+            objWriter.WriteLine(strLinea)
+            strLinea = Nothing
         Next WFila
 
 
@@ -408,7 +408,7 @@ Partial Public Class Form1
         ' 1 selects the English branches of every Select Case on idioma.
         idioma = 1
         My.Settings.Idioma = idioma
-        Dim testEncriptar As New encriptador
+        Dim encript As New encriptador
         Dim strArchivo As String = "c:\infoSISFI_NET\configuracion\idi.dp" ' Archivo a tratar
 
         ' The file is deleted before writing because FileMode.OpenOrCreate does not truncate, and
@@ -422,12 +422,12 @@ Partial Public Class Form1
         End If
 
         ' Encriptamos el idioma con el metodo EncriptarCadena
-        Dim archivoEncriptado As String = testEncriptar.EncriptarCadena(My.Settings.Idioma)
+        Dim idiomaEncriptado As String = encript.EncriptarCadena(My.Settings.Idioma)
 
         ' Creamos un FileStream para almacenar el idioma encriptado
         Dim fs As FileStream = File.Open(strArchivo, FileMode.OpenOrCreate, FileAccess.Write)
         Dim sWriter As New StreamWriter(fs)
-        sWriter.Write(archivoEncriptado)
+        sWriter.Write(idiomaEncriptado)
         sWriter.Close()
         My.Settings.Save()
 

@@ -8,10 +8,6 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region " INICIALIZAR SISTEMA "
-
-#End Region
-
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim x As New Process
         With x
