@@ -23,10 +23,9 @@ Partial Public Class Form1
         DBCon.Open()
         cmd = New MySqlCommand
         cmd.Connection = DBCon
-        ' A table name cannot be a command parameter, so it is built from server.Text with each
-        ' backtick doubled to keep the text inside the quoted identifier. For example, "A`B"
-        ' becomes `USUARIOSA``B`. Only the card number goes through @n_tarjeta.
-        cmd.CommandText = "SELECT * FROM `USUARIOS" & server.Text.Replace("`", "``") & "` where n_Tarjeta = @n_tarjeta;"
+        ' A table name cannot be a command parameter, so TablaServidor builds it. Only the card
+        ' number goes through @n_tarjeta.
+        cmd.CommandText = "SELECT * FROM " & TablaServidor("USUARIOS") & " where n_Tarjeta = @n_tarjeta;"
         cmd.Parameters.AddWithValue("@n_tarjeta", sUserFIR)
         cmd.CommandType = CommandType.Text
         Dim reader As IDataReader
@@ -139,7 +138,7 @@ Partial Public Class Form1
         DBCon.Open()
         cmd = New MySqlCommand
         cmd.Connection = DBCon
-        cmd.CommandText = "SELECT * FROM `USUARIOS" & server.Text.Replace("`", "``") & "` where dni = @dni;"
+        cmd.CommandText = "SELECT * FROM " & TablaServidor("USUARIOS") & " where dni = @dni;"
         cmd.Parameters.AddWithValue("@dni", sUserFIR)
         cmd.CommandType = CommandType.Text
         Dim reader As IDataReader
